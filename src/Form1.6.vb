@@ -22,46 +22,7 @@ Partial Public Class Form1
         Array.Clear(Wiederholung_ID, 0, Vokabel_ID.Length) 'Füllt ein Array mit Nullen
         locCommand.Connection = locConnection
 
-        ' Die nächsten Abfragedaten in das Array "Abfrage_Zeit" eintragen
-        Dim Zeiger As Integer
-        ' Abfrage_Zeit(n) is the cutoff for box n, which is now minus that box's interval. Units
-        ' are 0 minutes, 1 hours, 2 days and 3 months of 30.4 days. Any other unit leaves the
-        ' cutoff at now.
-        For Zeiger = 0 To 5
-            Abfrage_Zeit(Zeiger) = Date.Now 'aktuelle Uhrzeit als Startwert eintragen
-            Select Case Zeiger 'Abstand und Einheit aus Einstellungen holen
-                Case 0
-                    Abstand = My.Settings.Abstand01
-                    Einheit_Abstand = My.Settings.cmb01
-                Case 1
-                    Abstand = My.Settings.Abstand12
-                    Einheit_Abstand = My.Settings.cmb12
-                Case 2
-                    Abstand = My.Settings.Abstand23
-                    Einheit_Abstand = My.Settings.cmb23
-                Case 3
-                    Abstand = My.Settings.Abstand34
-                    Einheit_Abstand = My.Settings.cmb34
-                Case 4
-                    Abstand = My.Settings.Abstand45
-                    Einheit_Abstand = My.Settings.cmb45
-                Case 5
-                    Abstand = My.Settings.Abstand56
-                    Einheit_Abstand = My.Settings.cmb56
-            End Select
-            Select Case Einheit_Abstand 'Abstand vom Startwert abziehen
-                Case 0
-                    Abfrage_Zeit(Zeiger) = Abfrage_Zeit(Zeiger).AddMinutes(-Abstand)
-                Case 1
-                    Abfrage_Zeit(Zeiger) = Abfrage_Zeit(Zeiger).AddHours(-Abstand)
-                Case 2
-                    Abfrage_Zeit(Zeiger) = Abfrage_Zeit(Zeiger).AddDays(-Abstand)
-                Case 3
-                    ' Convert.ToInt16 rounds the day count, e.g. 2 months give 2 * 30.4 = 60.8, so
-                    ' the cutoff is 61 days back.
-                    Abfrage_Zeit(Zeiger) = Abfrage_Zeit(Zeiger).AddDays(-Convert.ToInt16(Abstand * 30.4)) 'Abstand * 30.4 = Abstand in Tage umrechen
-            End Select
-        Next
+        Call Abfrage_Zeit_berechnen()
 
         Try
             counter = 0  'Counter
@@ -134,6 +95,86 @@ Partial Public Class Form1
     End Sub
 #End Region
 #End Region
+
+    ''' <summary>
+    ''' Trägt die Stichtage der Fächer 1 bis 6 in Abfrage_Zeit ein.
+    ''' </summary>
+    Private Sub Abfrage_Zeit_berechnen()
+        ' Die nächsten Abfragedaten in das Array "Abfrage_Zeit" eintragen
+        Dim Zeiger As Integer
+        ' Abfrage_Zeit(n) is the cutoff for box n, which is now minus that box's interval. Units
+        ' are 0 minutes, 1 hours, 2 days and 3 months of 30.4 days. Any other unit leaves the
+        ' cutoff at now.
+        For Zeiger = 0 To 5
+            Abfrage_Zeit(Zeiger) = Date.Now 'aktuelle Uhrzeit als Startwert eintragen
+            Select Case Zeiger 'Abstand und Einheit aus Einstellungen holen
+                Case 0
+                    Abstand = My.Settings.Abstand01
+                    Einheit_Abstand = My.Settings.cmb01
+                Case 1
+                    Abstand = My.Settings.Abstand12
+                    Einheit_Abstand = My.Settings.cmb12
+                Case 2
+                    Abstand = My.Settings.Abstand23
+                    Einheit_Abstand = My.Settings.cmb23
+                Case 3
+                    Abstand = My.Settings.Abstand34
+                    Einheit_Abstand = My.Settings.cmb34
+                Case 4
+                    Abstand = My.Settings.Abstand45
+                    Einheit_Abstand = My.Settings.cmb45
+                Case 5
+                    Abstand = My.Settings.Abstand56
+                    Einheit_Abstand = My.Settings.cmb56
+            End Select
+            Select Case Einheit_Abstand 'Abstand vom Startwert abziehen
+                Case 0
+                    Abfrage_Zeit(Zeiger) = Abfrage_Zeit(Zeiger).AddMinutes(-Abstand)
+                Case 1
+                    Abfrage_Zeit(Zeiger) = Abfrage_Zeit(Zeiger).AddHours(-Abstand)
+                Case 2
+                    Abfrage_Zeit(Zeiger) = Abfrage_Zeit(Zeiger).AddDays(-Abstand)
+                Case 3
+                    ' Convert.ToInt16 rounds the day count, e.g. 2 months give 2 * 30.4 = 60.8, so
+                    ' the cutoff is 61 days back.
+                    Abfrage_Zeit(Zeiger) = Abfrage_Zeit(Zeiger).AddDays(-Convert.ToInt16(Abstand * 30.4)) 'Abstand * 30.4 = Abstand in Tage umrechen
+            End Select
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Bestimmt je Richtung den nächsten Abfragetermin. Ein Wort im Fach n (1 bis 6) ist fällig, sobald
+    ''' Datum_letzte_Abfrage plus der Abstand des Fachs vergangen ist, ein Wort im Fach 0 sofort. Ohne
+    ''' Wort in den Fächern 0 bis 6 gibt es keinen Termin.
+    ''' </summary>
+    Friend Sub nächstes_Abfragedatum_bestimmen()
+        locCommand.Connection = locConnection
+        Call Abfrage_Zeit_berechnen()
+        nächstes_Abfragedatum_En = nächstes_Abfragedatum_lesen("SELECT Fach_En, Datum_letzte_Abfrage_En FROM Vokabeln")
+        keine_Vok_En = (Datum = Nothing)
+        nächstes_Abfragedatum_De = nächstes_Abfragedatum_lesen("SELECT Fach_De, Datum_letzte_Abfrage_De FROM Vokabeln")
+        keine_Vok_De = (Datum = Nothing)
+    End Sub
+
+    Private Function nächstes_Abfragedatum_lesen(ByVal Abfrage As String) As Date
+        Datum = Nothing
+        locCommand.CommandText = Abfrage
+        locDataReader = locCommand.ExecuteReader
+        While locDataReader.Read
+            Fach = CShort(locDataReader.GetValue(0).ToString)
+            If Fach = 0 Then
+                Datum_letzte_Abfrage = Date.Now
+            ElseIf Fach <= 6 And Not IsDBNull(locDataReader.GetValue(1)) Then
+                ' Der Abstand des Fachs ist der Abstand seines Stichtags Abfrage_Zeit(Fach - 1) zu jetzt.
+                Datum_letzte_Abfrage = CDate(locDataReader.GetValue(1)).Add(Date.Now - Abfrage_Zeit(Fach - 1))
+            Else
+                Continue While
+            End If
+            If Datum = Nothing Or Datum_letzte_Abfrage < Datum Then Datum = Datum_letzte_Abfrage
+        End While
+        locDataReader.Close()
+        Return Datum
+    End Function
 
     Public Sub Shutdown()
 

@@ -314,6 +314,15 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
+    ''' Übernimmt beim Start die Einstellungen, die nur hier gesetzt werden.
+    ''' </summary>
+    Private Sub Form1_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        Anwahlversuch = My.Settings.numVerbindungsversuche
+        Erinnerungsverspätung = TimeSpan.FromMinutes(My.Settings.numErinnerungsverspätung)
+        tsmiErinnerung.Text = My.Settings.tsmiErinnerung
+    End Sub
+
+    ''' <summary>
     ''' Wurde beim Programmstart angegeben, das Programm im Hintergrund zu starten, so wird dieses versteckt.
     ''' </summary>
     Private Sub Form1_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown

@@ -1,0 +1,74 @@
+Public Class Vokabelliste
+    ''' <summary>
+    ''' False, solange die Liste Änderungen hat, die noch nicht in der Datenbank stehen.
+    ''' </summary>
+    Friend gespeichert As Boolean
+
+    Private Sub Vokabelliste_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Try
+            Me.WortartTableAdapter.Fill(Me.VokabellisteDataSet.Wortart)
+            Me.VokabelnTableAdapter.Fill(Me.VokabellisteDataSet.Vokabeln)
+        Catch ex As Exception
+            MessageBox.Show("Es konnten keine Daten eingelesen werden.", "Englisch Vokabel Lernprogramm", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            gespeichert = True
+            Me.Close()
+            Exit Sub
+        End Try
+        gespeichert = True
+    End Sub
+
+    ''' <summary>
+    ''' Schreibt alle Änderungen der Liste in die Datenbank und bestimmt danach den nächsten Abfragetermin.
+    ''' </summary>
+    Private Function Speichern() As Boolean
+        Me.Validate()
+        Me.VokabelnBindingSource.EndEdit()
+        Try
+            Me.VokabelnTableAdapter.Update(Me.VokabellisteDataSet.Vokabeln)
+        Catch ex As Exception
+            MessageBox.Show("Die Änderungen konnten nicht gespeichert werden." & vbLf & ex.Message, "Englisch Vokabel Lernprogramm", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return False
+        End Try
+        gespeichert = True
+        Form1.nächstes_Abfragedatum_bestimmen()
+        Return True
+    End Function
+
+    Private Sub btnSpeichern_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSpeichern.Click
+        Speichern()
+    End Sub
+
+    Private Sub btnEinkopieren_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEinkopieren.Click
+        NeueVokabelnEinkopieren.ShowDialog()
+    End Sub
+
+    Private Sub Vokabelliste_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If Not gespeichert Then
+            Select Case MessageBox.Show("Änderungen speichern?", "Englisch Vokabel Lernprogramm", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
+                Case System.Windows.Forms.DialogResult.Yes
+                    If Not Speichern() Then e.Cancel = True
+                Case System.Windows.Forms.DialogResult.Cancel
+                    e.Cancel = True
+            End Select
+        End If
+    End Sub
+
+    Private Sub dgvVokabeln_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvVokabeln.CellValueChanged
+        gespeichert = False
+    End Sub
+
+    Private Sub dgvVokabeln_UserDeletedRow(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowEventArgs) Handles dgvVokabeln.UserDeletedRow
+        gespeichert = False
+    End Sub
+
+    ''' <summary>
+    ''' Ein neues Wort beginnt in beiden Richtungen im Fach 0 ohne Wiederholung, wie beim Einkopieren.
+    ''' </summary>
+    Private Sub dgvVokabeln_DefaultValuesNeeded(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowEventArgs) Handles dgvVokabeln.DefaultValuesNeeded
+        e.Row.Cells(4).Value = 0
+        e.Row.Cells(5).Value = 0
+        e.Row.Cells(8).Value = 0
+        e.Row.Cells(9).Value = 0
+    End Sub
+
+End Class
