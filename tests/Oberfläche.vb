@@ -1,0 +1,122 @@
+Imports System.Reflection
+Imports System.Runtime.ExceptionServices
+Imports System.Threading
+Imports Englisch_Vokabel_Lernprogramm.My
+
+''' <summary>
+''' Führt die Schritte der Tests auf einem eigenen Oberflächen-Thread aus, wie im Programm, und
+''' bedient dort Meldungen und Dialoge, die der Programmcode modal öffnet.
+''' </summary>
+Public Module Oberfläche
+    Private Steuerung As Control
+    Private ReadOnly Sperre As New Object
+    Private ReadOnly Dialoge As New List(Of Func(Of Form, Boolean))
+    Private ReadOnly Antworten As New Queue(Of DialogResult)
+    ''' <summary>Texte aller Meldungen, die seit dem Start des Tests erschienen sind.</summary>
+    Public ReadOnly Meldungen As New List(Of String)
+
+    Public Sub Ausführen(ByVal Arbeit As Action)
+        SyncLock Sperre
+            If Steuerung Is Nothing Then
+                Dim Bereit As New ManualResetEvent(False)
+                Dim t As New Thread(Sub()
+                                        Steuerung = New Control()
+                                        Steuerung.CreateControl()
+                                        Dim Uhr As New System.Windows.Forms.Timer With {.Interval = 50}
+                                        AddHandler Uhr.Tick, AddressOf Dialoge_bedienen
+                                        Uhr.Start()
+                                        Bereit.Set()
+                                        System.Windows.Forms.Application.Run()
+                                    End Sub)
+                t.SetApartmentState(ApartmentState.STA)
+                t.IsBackground = True
+                t.Start()
+                Bereit.WaitOne()
+            End If
+        End SyncLock
+        Dim Fehler As Exception = Nothing
+        Steuerung.Invoke(New MethodInvoker(Sub()
+                                               Try
+                                                   Arbeit()
+                                               Catch ex As Exception
+                                                   Fehler = ex
+                                               End Try
+                                           End Sub))
+        If Fehler IsNot Nothing Then ExceptionDispatchInfo.Capture(Fehler).Throw()
+    End Sub
+
+    ''' <summary>Beantwortet die nächste Meldung mit dieser Schaltfläche (sonst OK).</summary>
+    Public Sub Meldung_beantworten(ByVal Antwort As DialogResult)
+        Antworten.Enqueue(Antwort)
+    End Sub
+
+    ''' <summary>Bedient das nächste Fenster vom Typ T, sobald es sichtbar ist.</summary>
+    Public Sub Bei_Dialog(Of T As Form)(ByVal Aktion As Action(Of T))
+        Dialoge.Add(Function(f As Form)
+                        If Not TypeOf f Is T Then Return False
+                        Aktion(CType(f, T))
+                        Return True
+                    End Function)
+    End Sub
+
+    Private Sub Dialoge_bedienen(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f As Form In New List(Of Form)(System.Windows.Forms.Application.OpenForms.Cast(Of Form)())
+            If Not f.Visible Then Continue For
+            If f.GetType().Name = "MessageBoxForm" Then
+                Meldungen.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+                f.DialogResult = If(Antworten.Count > 0, Antworten.Dequeue(), DialogResult.OK)
+                Exit Sub
+            End If
+            For Each Dialog As Func(Of Form, Boolean) In Dialoge
+                If Dialog(f) Then
+                    Dialoge.Remove(Dialog)
+                    Exit Sub
+                End If
+            Next
+        Next
+    End Sub
+
+    ''' <summary>Schließt alle Fenster und setzt Einstellungen und Standardinstanzen zurück.</summary>
+    Public Sub Aufräumen()
+        Ausführen(Sub()
+                      Dialoge.Clear()
+                      Antworten.Clear()
+                      Meldungen.Clear()
+                      For Each f As Form In New List(Of Form)(System.Windows.Forms.Application.OpenForms.Cast(Of Form)())
+                          If TypeOf f Is Form1 Then CType(f, Form1).SQL_Verbindung_beenden()
+                          f.Dispose()
+                      Next
+                      MySettings.Default.Reset()
+                  End Sub)
+    End Sub
+
+    Public Function Feld(ByVal Objekt As Object, ByVal Name As String) As Object
+        Return Objekt.GetType().GetField(Name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(Objekt)
+    End Function
+
+    Public Sub Feld_setzen(ByVal Objekt As Object, ByVal Name As String, ByVal Wert As Object)
+        Objekt.GetType().GetField(Name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).SetValue(Objekt, Wert)
+    End Sub
+
+    ''' <summary>Ruft eine (auch private) Methode auf, etwa einen Ereignishandler.</summary>
+    Public Function Aufrufen(ByVal Objekt As Object, ByVal Name As String, ByVal ParamArray Argumente() As Object) As Object
+        Try
+            Return Objekt.GetType().GetMethod(Name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(Objekt, Argumente)
+        Catch ex As TargetInvocationException
+            ExceptionDispatchInfo.Capture(ex.InnerException).Throw()
+            Return Nothing
+        End Try
+    End Function
+
+    ''' <summary>Ein Klick, wie ihn der Ereignishandler bekommt.</summary>
+    Public Sub Klicken(ByVal Objekt As Object, ByVal Handler As String)
+        Aufrufen(Objekt, Handler, Objekt, EventArgs.Empty)
+    End Sub
+End Module
+
+''' <summary>Jeder Test beginnt mit geschlossenen Fenstern und den Standardeinstellungen.</summary>
+Public MustInherit Class Programmtest
+    Protected Sub New()
+        Aufräumen()
+    End Sub
+End Class
