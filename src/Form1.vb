@@ -183,7 +183,7 @@ Partial Public Class Form1
     ''' </summary>
     Private GongTimer As Int16 = 0
     Private Zeitabstand(5) As TimeSpan
-    Friend SQL_Verbindung As Byte = CByte(0)
+    Friend SQL_Verbindung As Int16 = 0
     Friend Verzögern As Boolean = True
     Private Deutsch_Abfrage As Boolean
     Private Dialog_Result As Int16

@@ -82,8 +82,12 @@ Public Module Oberfläche
                       Dialoge.Clear()
                       Antworten.Clear()
                       Meldungen.Clear()
-                      For Each f As Form In New List(Of Form)(System.Windows.Forms.Application.OpenForms.Cast(Of Form)())
+                      Dim Formulare As Object = MyProject.Forms
+                      For Each Standardinstanz As FieldInfo In Formulare.GetType().GetFields()
+                          Dim f As Form = TryCast(Standardinstanz.GetValue(Formulare), Form)
+                          If f Is Nothing Then Continue For
                           If TypeOf f Is Form1 Then CType(f, Form1).SQL_Verbindung_beenden()
+                          Standardinstanz.SetValue(Formulare, Nothing)
                           f.Dispose()
                       Next
                       MySettings.Default.Reset()

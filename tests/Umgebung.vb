@@ -41,3 +41,22 @@ Public Module Umgebung
         Return Ergebnis
     End Function
 End Module
+
+''' <summary>Hilfen für Tests mit Datenbank.</summary>
+Public Module Datenbankhilfen
+    ''' <summary>Zeigt das Hauptfenster (Load) und verbindet wie der erste Timer_Tick.</summary>
+    Public Function Verbundenes_Hauptfenster() As Form1
+        Dim f As Form1 = MyProject.Forms.Form1
+        f.Show()
+        Aufrufen(f, "Timer_Tick", f.Timer, EventArgs.Empty)
+        Return f
+    End Function
+
+    ''' <summary>Legt ein Wort an (Wortart 1) und gibt seine Vokabel_ID zurück.</summary>
+    Public Function Wort(ByVal Datei As String, ByVal Englisch As String, ByVal Deutsch As String, ByVal Fach As Integer, Optional ByVal Tage_her As Integer = -1, Optional ByVal Wdh As Integer = 0) As Integer
+        Dim Datum As String = If(Tage_her < 0, "NULL", "'" & Date.Now.AddDays(-Tage_her).ToString("yyyy-MM-dd HH:mm:ss") & ".000" & "'")
+        Sql(Datei, "INSERT INTO Vokabeln (Englisch, Deutsch, Wortart_ID, Fach_En, Fach_De, Datum_letzte_Abfrage_En, Datum_letzte_Abfrage_De, Wdh_En, Wdh_De) VALUES ('" &
+            Englisch & "', '" & Deutsch & "', 1, '" & Fach & "', '" & Fach & "', " & Datum & ", " & Datum & ", '" & Wdh & "', '" & Wdh & "')")
+        Return CInt(Sql(Datei, "SELECT max(Vokabel_ID) FROM Vokabeln")(0)(0))
+    End Function
+End Module
