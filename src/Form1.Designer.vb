@@ -942,6 +942,7 @@ Partial Class Form1
         'btnAbfrage_abbrechen
         '
         Me.btnAbfrage_abbrechen.BackColor = System.Drawing.Color.Red
+        Me.btnAbfrage_abbrechen.Enabled = False
         Me.btnAbfrage_abbrechen.Font = New System.Drawing.Font("Bitstream Vera Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.btnAbfrage_abbrechen.Location = New System.Drawing.Point(597, 374)
         Me.btnAbfrage_abbrechen.Name = "btnAbfrage_abbrechen"

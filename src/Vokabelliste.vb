@@ -5,6 +5,13 @@ Public Class Vokabelliste
     Friend gespeichert As Boolean
 
     Private Sub Vokabelliste_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Ein neues Wort beginnt in beiden Richtungen im Fach 0 ohne Wiederholung, wie beim Einkopieren.
+        With Me.VokabellisteDataSet.Vokabeln
+            .Fach_EnColumn.DefaultValue = "0"
+            .Fach_DeColumn.DefaultValue = "0"
+            .Wdh_EnColumn.DefaultValue = "0"
+            .Wdh_DeColumn.DefaultValue = "0"
+        End With
         Try
             Me.WortartTableAdapter.Fill(Me.VokabellisteDataSet.Wortart)
             Me.VokabelnTableAdapter.Fill(Me.VokabellisteDataSet.Vokabeln)
@@ -21,8 +28,12 @@ Public Class Vokabelliste
     ''' Schreibt alle Änderungen der Liste in die Datenbank und bestimmt danach den nächsten Abfragetermin.
     ''' </summary>
     Private Function Speichern() As Boolean
-        Me.Validate()
+        Me.dgvVokabeln.EndEdit()
         Me.VokabelnBindingSource.EndEdit()
+        ' Leer gebliebene neue Zeilen sind keine Vokabeln.
+        For Each Zeile As VokabellisteDataSet.VokabelnRow In Me.VokabellisteDataSet.Vokabeln.Select("", "", DataViewRowState.Added)
+            If Zeile.IsEnglischNull And Zeile.IsDeutschNull And Zeile.IsWortart_IDNull Then Zeile.Delete()
+        Next
         Try
             Me.VokabelnTableAdapter.Update(Me.VokabellisteDataSet.Vokabeln)
         Catch ex As Exception
@@ -62,13 +73,23 @@ Public Class Vokabelliste
     End Sub
 
     ''' <summary>
-    ''' Ein neues Wort beginnt in beiden Richtungen im Fach 0 ohne Wiederholung, wie beim Einkopieren.
+    ''' Die gewählte Wortart wird sofort in die Zeile übernommen; Monos Auswahlliste im Gitter gibt
+    ''' sie beim Beenden der Bearbeitung nicht weiter.
     ''' </summary>
-    Private Sub dgvVokabeln_DefaultValuesNeeded(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowEventArgs) Handles dgvVokabeln.DefaultValuesNeeded
-        e.Row.Cells(4).Value = 0
-        e.Row.Cells(5).Value = 0
-        e.Row.Cells(8).Value = 0
-        e.Row.Cells(9).Value = 0
+    Private Sub dgvVokabeln_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgvVokabeln.EditingControlShowing
+        Dim Auswahl As ComboBox = TryCast(e.Control, ComboBox)
+        If Auswahl IsNot Nothing Then
+            RemoveHandler Auswahl.SelectedIndexChanged, AddressOf Wortart_gewählt
+            AddHandler Auswahl.SelectedIndexChanged, AddressOf Wortart_gewählt
+        End If
+    End Sub
+
+    Private Sub Wortart_gewählt(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim Auswahl As ComboBox = CType(sender, ComboBox)
+        If dgvVokabeln.CurrentCell IsNot Nothing AndAlso dgvVokabeln.CurrentCell.ColumnIndex = 0 AndAlso Auswahl.SelectedValue IsNot Nothing _
+            AndAlso Not Auswahl.SelectedValue.Equals(dgvVokabeln.CurrentCell.Value) Then
+            dgvVokabeln.CurrentCell.Value = Auswahl.SelectedValue
+        End If
     End Sub
 
 End Class
