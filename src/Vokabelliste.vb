@@ -15,6 +15,9 @@ Public Class Vokabelliste
         Try
             Me.WortartTableAdapter.Fill(Me.VokabellisteDataSet.Wortart)
             Me.VokabelnTableAdapter.Fill(Me.VokabellisteDataSet.Vokabeln)
+            ' Monos Gitter übernimmt die gelesenen Zeilen erst, wenn es neu gebunden wird.
+            Me.dgvVokabeln.DataSource = Nothing
+            Me.dgvVokabeln.DataSource = Me.VokabelnBindingSource
         Catch ex As Exception
             MessageBox.Show("Es konnten keine Daten eingelesen werden.", "Englisch Vokabel Lernprogramm", MessageBoxButtons.OK, MessageBoxIcon.Error)
             gespeichert = True

@@ -90,6 +90,9 @@ Public Class Wortarten
         Try
             Me.WortartTableAdapter.Connection.ConnectionString = "Data Source=.\SQLEXPRESS;Connect Timeout=" & My.Settings.ConnectTimeout & ";AttachDbFilename=" & My.Settings.Datenbankpfad & ";Integrated Security=True;User Instance=True"
             Me.WortartTableAdapter.Fill(Me.VokabellisteDataSet.Wortart)
+            ' Monos Gitter übernimmt die gelesenen Zeilen erst, wenn es neu gebunden wird.
+            Me.dgvWortart.DataSource = Nothing
+            Me.dgvWortart.DataSource = Me.WortartBindingSource
         Catch ex As Exception
             MessageBox.Show("Es konnten keine Daten eingelesen werden.", "Englisch Vokabel Lernprogramm", MessageBoxButtons.OK, MessageBoxIcon.Error)
             FormClose = True
@@ -108,6 +111,14 @@ Public Class Wortarten
             Cell_Value = dgvWortart.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString()
             If ((Cell_Value <> dgvWortart.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString().Trim())) And (e.ColumnIndex < 4) Then dgvWortart.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = dgvWortart.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString().Trim()
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Unter Mono erreichen die Tasten im bearbeiteten Feld KeyDown des Formulars nicht; eine geänderte
+    ''' Zelle zählt darum auch so als Änderung.
+    ''' </summary>
+    Private Sub dgvWortart_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvWortart.CellValueChanged
+        gespeichert = False
     End Sub
 
     Private Sub dgvWortart_CellEnter(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvWortart.CellEnter
