@@ -216,7 +216,7 @@ Partial Class Form1
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 89.0!))
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 89.0!))
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 62.0!))
-        Me.TableLayoutPanel1.Controls.Add(Me.txtDeu10, 0, 10)
+        Me.TableLayoutPanel1.Controls.Add(Me.txtDeu10, 1, 10)
         Me.TableLayoutPanel1.Controls.Add(Me.lblFach, 4, 0)
         Me.TableLayoutPanel1.Controls.Add(Me.lblHinweis, 3, 0)
         Me.TableLayoutPanel1.Controls.Add(Me.lblWortart, 2, 0)
@@ -269,7 +269,7 @@ Partial Class Form1
         Me.TableLayoutPanel1.Controls.Add(Me.txtFach10, 4, 10)
         Me.TableLayoutPanel1.Controls.Add(Me.txtHinweis10, 3, 10)
         Me.TableLayoutPanel1.Controls.Add(Me.txtEng10, 0, 10)
-        Me.TableLayoutPanel1.Controls.Add(Me.txtWortart10, 1, 10)
+        Me.TableLayoutPanel1.Controls.Add(Me.txtWortart10, 2, 10)
         Me.TableLayoutPanel1.Controls.Add(Me.txtHinweis1, 3, 1)
         Me.TableLayoutPanel1.Location = New System.Drawing.Point(16, 40)
         Me.TableLayoutPanel1.Name = "TableLayoutPanel1"
