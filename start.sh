@@ -4,6 +4,8 @@
 # when it does not exist yet. Without a display the program runs under xvfb-run.
 set -euo pipefail
 cd "$(dirname "$0")"
+# The autostart key that every Windows has, in Mono's registry.
+mkdir -p /etc/mono/registry/LocalMachine/software/microsoft/windows/currentversion/run
 dotnet build src/EnglischVokabelLernprogramm.vbproj -nologo -v quiet
 dotnet build stubs/SqlExpress.vbproj -nologo -v quiet
 programm=src/bin/Debug/net48

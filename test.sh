@@ -3,6 +3,8 @@
 # under Mono and Xvfb. The tests start the stand-in themselves.
 set -euo pipefail
 cd "$(dirname "$0")"
+# The autostart key that every Windows has, in Mono's registry.
+mkdir -p /etc/mono/registry/LocalMachine/software/microsoft/windows/currentversion/run
 dotnet build tests/EnglischVokabelLernprogramm.Tests.vbproj -nologo -v quiet
 packages=$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')
 home=$(mktemp -d)
@@ -11,7 +13,7 @@ status=0
 HOME="$home" MONO_IOMAP=all NTLM_USER_FILE="$PWD/stubs/ntlm_user" \
   xvfb-run -a -s "-screen 0 1280x800x24" \
   mono "$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
-  tests/bin/Debug/net48/EnglischVokabelLernprogramm.Tests.dll -parallel none "$@" | tee "$home/log" || status=$?
+  tests/bin/Debug/net48/EnglischVokabelLernprogramm.Tests.dll -parallel none -noappdomain "$@" | tee "$home/log" || status=$?
 # The runner's summary as a plain closing line.
 sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/\1 \2 \3 \4/p' "$home/log" |
   awk '{ print $1 - $2 - $3 - $4 " passed, " $2 + $3 " failed, " $4 " skipped" }'

@@ -133,6 +133,8 @@ Partial Public Class Form1
                 MessageBox.Show("Sie können während einer Vokabelabfrage keine Einstellungen ändern!", "Englisch Vokabel Lernprogramm", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
                 Einstellungen.ShowDialog()
+                ' Die Erinnerungsverspätung aus den Einstellungen gilt sofort.
+                Erinnerungsverspätung = TimeSpan.FromMinutes(My.Settings.numErinnerungsverspätung)
             End If
         End If
     End Sub

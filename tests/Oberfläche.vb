@@ -118,9 +118,15 @@ Public Module Oberfläche
     End Sub
 End Module
 
-''' <summary>Jeder Test beginnt mit geschlossenen Fenstern und den Standardeinstellungen.</summary>
+''' <summary>Jeder Test beginnt und endet mit geschlossenen Fenstern und den Standardeinstellungen.</summary>
 Public MustInherit Class Programmtest
+    Implements IDisposable
+
     Protected Sub New()
+        Aufräumen()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
         Aufräumen()
     End Sub
 End Class

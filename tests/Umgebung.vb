@@ -17,7 +17,7 @@ Public Module Umgebung
         Dim Ordner As String = Path.Combine(Path.GetTempPath(), "evl-tests", Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(Ordner)
         Dim Datei As String = Path.Combine(Ordner, "Vokabelliste.mdf")
-        SqlExpress.Datenbank.Erstellen(Datei, File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Vokabelliste.sql")))
+        SqlExpress.Datenbank.Erstellen(Datei, File.ReadAllText(Path.Combine(Path.GetDirectoryName(GetType(Umgebung).Assembly.Location), "Vokabelliste.sql")))
         MySettings.Default.Datenbankpfad = Datei
         Return Datei
     End Function
@@ -59,4 +59,25 @@ Public Module Datenbankhilfen
             Englisch & "', '" & Deutsch & "', 1, '" & Fach & "', '" & Fach & "', " & Datum & ", " & Datum & ", '" & Wdh & "', '" & Wdh & "')")
         Return CInt(Sql(Datei, "SELECT max(Vokabel_ID) FROM Vokabeln")(0)(0))
     End Function
+End Module
+
+''' <summary>Hilfen für die Abfrage im Hauptfenster.</summary>
+Public Module Abfragehilfen
+    ''' <summary>Das Textfeld einer Spalte (txtEng, txtDeu, txtFach, …) in Zeile 1 bis 10.</summary>
+    Public Function Textfeld(ByVal f As Form1, ByVal Spalte As String, ByVal Zeile As Integer) As TextBox
+        Return CType(f.Controls.Find(Spalte & Zeile, True)(0), TextBox)
+    End Function
+
+    ''' <summary>
+    ''' Trägt zu jeder gezeigten Vorgabe die Antwort aus Lösungen ein, außer für die Wörter in Falsch.
+    ''' </summary>
+    Public Sub Antworten_eintragen(ByVal f As Form1, ByVal Lösungen As Dictionary(Of String, String), ParamArray Falsch() As String)
+        Dim Vorgabe As String = If(f.cbDeutsch.Checked, "txtEng", "txtDeu")
+        Dim Antwort As String = If(f.cbDeutsch.Checked, "txtDeu", "txtEng")
+        For i As Integer = 1 To 10
+            Dim Gezeigt As String = Textfeld(f, Vorgabe, i).Text
+            If Gezeigt = "" Then Continue For
+            Textfeld(f, Antwort, i).Text = If(Array.IndexOf(Falsch, Gezeigt) >= 0, "falsch", Lösungen(Gezeigt))
+        Next
+    End Sub
 End Module
