@@ -10,7 +10,7 @@ Imports Englisch_Vokabel_Lernprogramm.My
 Public Module Oberfläche
     Private Steuerung As Control
     Private ReadOnly Sperre As New Object
-    Private ReadOnly Dialoge As New List(Of Func(Of Form, Boolean))
+    Private ReadOnly Dialoge As New List(Of KeyValuePair(Of Type, Action(Of Form)))
     Private ReadOnly Antworten As New Queue(Of DialogResult)
     ''' <summary>Texte aller Meldungen, die seit dem Start des Tests erschienen sind.</summary>
     Public ReadOnly Meldungen As New List(Of String)
@@ -52,13 +52,13 @@ Public Module Oberfläche
 
     ''' <summary>Bedient das nächste Fenster vom Typ T, sobald es sichtbar ist.</summary>
     Public Sub Bei_Dialog(Of T As Form)(ByVal Aktion As Action(Of T))
-        Dialoge.Add(Function(f As Form)
-                        If Not TypeOf f Is T Then Return False
-                        Aktion(CType(f, T))
-                        Return True
-                    End Function)
+        Dialoge.Add(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) Aktion(CType(f, T))))
     End Sub
 
+    ''' <summary>
+    ''' Läuft im Takt der Uhr: beantwortet Meldungen und übergibt offene Fenster ihrer Bedienung, die
+    ''' danach außerhalb des Takts läuft, damit sie selbst wieder Meldungen öffnen kann.
+    ''' </summary>
     Private Sub Dialoge_bedienen(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In New List(Of Form)(System.Windows.Forms.Application.OpenForms.Cast(Of Form)())
             If Not f.Visible Then Continue For
@@ -67,9 +67,12 @@ Public Module Oberfläche
                 f.DialogResult = If(Antworten.Count > 0, Antworten.Dequeue(), DialogResult.OK)
                 Exit Sub
             End If
-            For Each Dialog As Func(Of Form, Boolean) In Dialoge
-                If Dialog(f) Then
+            For Each Dialog As KeyValuePair(Of Type, Action(Of Form)) In Dialoge
+                If Dialog.Key Is f.GetType() Then
                     Dialoge.Remove(Dialog)
+                    Dim Fenster As Form = f
+                    Dim Bedienung As Action(Of Form) = Dialog.Value
+                    Steuerung.BeginInvoke(New MethodInvoker(Sub() Bedienung.Invoke(Fenster)))
                     Exit Sub
                 End If
             Next
