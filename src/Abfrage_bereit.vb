@@ -18,12 +18,15 @@ Public Class Abfrage_bereit
     End Sub
 
     Private Sub btnAbfrage_starten_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAbfrage_starten.Click
-        Me.DialogResult = Windows.Forms.DialogResult.OK
+        ' Set before DialogResult: under Mono, setting it on a modal form already raises FormClosed.
         Button_clicked = True
+        Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
 
     Private Sub btnAbfrage_nicht_starten_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAbfrage_nicht_starten.Click
+        ' Set before DialogResult and Close so FormClosed skips the fallback.
+        Button_clicked = True
         ' Checked gives Cancel (remind again), unchecked gives Abort, so the caller can tell the
         ' two skips apart.
         If cbErneut_erinnern.Checked Then
@@ -31,8 +34,6 @@ Public Class Abfrage_bereit
         Else
             Me.DialogResult = Windows.Forms.DialogResult.Abort
         End If
-        ' Set before Close so FormClosed skips the fallback.
-        Button_clicked = True
         Me.Close()
     End Sub
 

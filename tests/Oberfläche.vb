@@ -9,15 +9,19 @@ Imports Englisch_Vokabel_Lernprogramm.My
 ''' </summary>
 Public Module Oberfläche
     Private Steuerung As Control
+    Private Oberflächenthread As Thread
     Private ReadOnly Sperre As New Object
     Private ReadOnly Dialoge As New List(Of KeyValuePair(Of Type, Action(Of Form)))
     Private ReadOnly Antworten As New Queue(Of DialogResult)
     ''' <summary>Texte aller Meldungen, die seit dem Start des Tests erschienen sind.</summary>
     Public ReadOnly Meldungen As New List(Of String)
+    Private Fehler_im_Dialog As Exception
+    Private ReadOnly Gesehen As New HashSet(Of Form)
 
     Public Sub Ausführen(ByVal Arbeit As Action)
         SyncLock Sperre
-            If Steuerung Is Nothing Then
+            ' Beendet der Programmcode die Anwendung (Application.Exit), endet auch dieser Thread.
+            If Steuerung Is Nothing OrElse Not Oberflächenthread.IsAlive Then
                 Dim Bereit As New ManualResetEvent(False)
                 Dim t As New Thread(Sub()
                                         Steuerung = New Control()
@@ -31,18 +35,39 @@ Public Module Oberfläche
                 t.SetApartmentState(ApartmentState.STA)
                 t.IsBackground = True
                 t.Start()
+                Oberflächenthread = t
                 Bereit.WaitOne()
             End If
         End SyncLock
         Dim Fehler As Exception = Nothing
-        Steuerung.Invoke(New MethodInvoker(Sub()
-                                               Try
-                                                   Arbeit()
-                                               Catch ex As Exception
-                                                   Fehler = ex
-                                               End Try
-                                           End Sub))
+        Dim Fertig As New ManualResetEvent(False)
+        Steuerung.BeginInvoke(New MethodInvoker(Sub()
+                                                    Try
+                                                        Arbeit()
+                                                    Catch ex As Exception
+                                                        Fehler = ex
+                                                    Finally
+                                                        Fertig.Set()
+                                                    End Try
+                                                End Sub))
+        If Not Fertig.WaitOne(TimeSpan.FromSeconds(60)) Then
+            ' Ein Fenster wartet auf eine Bedienung, die der Test nicht vorsieht: schließen, damit es weitergeht.
+            Steuerung.BeginInvoke(New MethodInvoker(Sub()
+                                                        For Each f As Form In New List(Of Form)(System.Windows.Forms.Application.OpenForms.Cast(Of Form)())
+                                                            If f.Modal Then f.Close()
+                                                        Next
+                                                    End Sub))
+            Fertig.WaitOne(TimeSpan.FromSeconds(10))
+            Throw New TimeoutException("Ein Fenster blieb offen: " & String.Join(", ", Meldungen))
+        End If
+        If Fehler Is Nothing Then Fehler = Fehler_im_Dialog
+        Fehler_im_Dialog = Nothing
         If Fehler IsNot Nothing Then ExceptionDispatchInfo.Capture(Fehler).Throw()
+    End Sub
+
+    ''' <summary>Wartet, bis der Programmcode die Anwendung mit Application.Exit beendet hat.</summary>
+    Public Sub Auf_Programmende_warten()
+        Assert.True(Oberflächenthread.Join(TimeSpan.FromSeconds(10)))
     End Sub
 
     ''' <summary>Beantwortet die nächste Meldung mit dieser Schaltfläche (sonst OK).</summary>
@@ -67,12 +92,26 @@ Public Module Oberfläche
                 f.DialogResult = If(Antworten.Count > 0, Antworten.Dequeue(), DialogResult.OK)
                 Exit Sub
             End If
+            ' Bedient wird ein Fenster erst, wenn es schon einen Takt lang offen ist und seine Anzeige fertig ist.
+            If Not Gesehen.Contains(f) Then
+                Gesehen.Add(f)
+                Continue For
+            End If
             For Each Dialog As KeyValuePair(Of Type, Action(Of Form)) In Dialoge
                 If Dialog.Key Is f.GetType() Then
+                    Gesehen.Remove(f)
                     Dialoge.Remove(Dialog)
                     Dim Fenster As Form = f
                     Dim Bedienung As Action(Of Form) = Dialog.Value
-                    Steuerung.BeginInvoke(New MethodInvoker(Sub() Bedienung.Invoke(Fenster)))
+                    Steuerung.BeginInvoke(New MethodInvoker(Sub()
+                                                                Try
+                                                                    Bedienung.Invoke(Fenster)
+                                                                Catch ex As Exception
+                                                                    ' Der Fehler geht an den Test; das Fenster wird geschlossen.
+                                                                    Fehler_im_Dialog = ex
+                                                                    Fenster.Close()
+                                                                End Try
+                                                            End Sub))
                     Exit Sub
                 End If
             Next
@@ -83,6 +122,7 @@ Public Module Oberfläche
     Public Sub Aufräumen()
         Ausführen(Sub()
                       Dialoge.Clear()
+                      Gesehen.Clear()
                       Antworten.Clear()
                       Meldungen.Clear()
                       Dim Formulare As Object = MyProject.Forms
