@@ -32,6 +32,10 @@ Public Class EinstellungenTests
         Assert.Equal(CByte(20), MySettings.Default.numPaketgröße)
         Assert.Equal(CByte(1), MySettings.Default.cmbFalsche_Vokabel)
         Assert.False(MySettings.Default.cbSounds_abspielen)
+        ' Werte, die der Dialog nicht ändert, bleiben erhalten.
+        Assert.Equal("Erinnerung Ein", MySettings.Default.tsmiErinnerung)
+        Assert.Equal("LWin + Q", MySettings.Default.Programm_beenden)
+        Assert.True(MySettings.Default.cbErneut_erinnern)
     End Sub
 
     <Fact>
