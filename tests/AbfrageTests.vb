@@ -1,6 +1,7 @@
 Imports Englisch_Vokabel_Lernprogramm.My
 
 ''' <summary>Die Abfrage in beiden Richtungen, mit zweitem Versuch und Abbruch.</summary>
+<Collection("Programm")>
 Public Class AbfrageTests
     Inherits Programmtest
 

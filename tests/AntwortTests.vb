@@ -1,6 +1,7 @@
 Imports Englisch_Vokabel_Lernprogramm.My
 
 ''' <summary>Die Antwortprüfung und die Farben der Wortarten, ohne Datenbank.</summary>
+<Collection("Programm")>
 Public Class AntwortTests
     Inherits Programmtest
 

@@ -2,6 +2,7 @@ Imports Englisch_Vokabel_Lernprogramm.My
 Imports Englisch_Vokabel_Lernprogramm.VokabellisteDataSetTableAdapters
 
 ''' <summary>Verbindung, Auswahl und Rückschreiben über den Platzhalter für SQL Server Express.</summary>
+<Collection("Programm")>
 Public Class DatenbankTests
     Inherits Programmtest
 

@@ -3,6 +3,7 @@ Imports Microsoft.Win32
 Imports Englisch_Vokabel_Lernprogramm.My
 
 ''' <summary>Einstellungen, Autostart und Start im Hintergrund.</summary>
+<Collection("Programm")>
 Public Class EinstellungenTests
     Inherits Programmtest
 

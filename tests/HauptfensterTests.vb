@@ -2,6 +2,7 @@ Imports System.IO
 Imports Englisch_Vokabel_Lernprogramm.My
 
 ''' <summary>Tastenkombinationen, Erinnerung, Infobereich, Hilfe, Info und Beenden.</summary>
+<Collection("Programm")>
 Public Class HauptfensterTests
     Inherits Programmtest
 

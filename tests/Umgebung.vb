@@ -9,6 +9,11 @@ Imports Mono.Data.Sqlite
 Public Module Umgebung
     Private Server As SqlExpress.SqlExpressServer
 
+    Public Sub Beenden()
+        SqlClient.SqlConnection.ClearAllPools()
+        If Server IsNot Nothing Then Server.Beenden()
+    End Sub
+
     Public Function Neue_Datenbank() As String
         If Server Is Nothing Then
             Server = New SqlExpress.SqlExpressServer()
@@ -81,3 +86,20 @@ Public Module Abfragehilfen
         Next
     End Sub
 End Module
+
+''' <summary>
+''' Alle Tests teilen sich den Oberflächen-Thread und den Platzhalter; am Ende des Laufs werden die
+''' Verbindungen geschlossen und der Platzhalter beendet.
+''' </summary>
+<CollectionDefinition("Programm")>
+Public Class Programmsammlung
+    Implements ICollectionFixture(Of Laufende)
+End Class
+
+Public Class Laufende
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Umgebung.Beenden()
+    End Sub
+End Class

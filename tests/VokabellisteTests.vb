@@ -1,6 +1,7 @@
 Imports Englisch_Vokabel_Lernprogramm.My
 
 ''' <summary>Vokabelliste, Neue Vokabeln einkopieren und Wortarten.</summary>
+<Collection("Programm")>
 Public Class VokabellisteTests
     Inherits Programmtest
 
