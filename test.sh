@@ -14,7 +14,10 @@ HOME="$home" MONO_IOMAP=all NTLM_USER_FILE="$PWD/stubs/ntlm_user" \
   xvfb-run -a -s "-screen 0 1280x800x24" \
   mono "$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
   tests/bin/Debug/net48/EnglischVokabelLernprogramm.Tests.dll -parallel none -noappdomain "$@" | tee "$home/log" || status=$?
-# The runner's summary as a plain closing line.
-sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/\1 \2 \3 \4/p' "$home/log" |
-  awk '{ print $1 - $2 - $3 - $4 " passed, " $2 + $3 " failed, " $4 " skipped" }'
-exit $status
+# The runner's summary decides, as a plain closing line: Mono may still fail while it shuts Windows
+# Forms down after the last test (a tray icon's finalizer), which is no test result.
+summary=$(sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/\1 \2 \3 \4/p' "$home/log")
+[ -n "$summary" ] || exit $(( status == 0 ? 1 : status ))
+set -- $summary
+echo "$(( $1 - $2 - $3 - $4 )) passed, $(( $2 + $3 )) failed, $4 skipped"
+[ "$1" -gt 0 ] && [ "$2" -eq 0 ] && [ "$3" -eq 0 ]

@@ -40,6 +40,38 @@ Public Class DatenbankTests
     End Sub
 
     <Fact>
+    Public Sub Verbindung_von_Hand_über_das_Menü_und_die_Einstellungen()
+        Dim Datei As String = Neue_Datenbank()
+        MySettings.Default.Datenbankpfad = Datei & ".fehlt"
+        Ausführen(Sub()
+                      Dim f As Form1 = MyProject.Forms.Form1
+                      f.Show()
+                      f.Timer.Enabled = False
+                      Aufrufen(f, "Timer_Tick", f.Timer, EventArgs.Empty)
+                      Assert.True(f.tsmiVerbindung.Enabled)
+                      MySettings.Default.Datenbankpfad = Datei
+                      Klicken(f, "tsmiVerbindung_Click")
+                      Assert.Equal(ConnectionState.Open, f.locConnection.State)
+                      Assert.Equal(Color.Green, f.lblVerbindung.BackColor)
+                      Assert.False(f.tsmiVerbindung.Enabled)
+
+                      f.SQL_Verbindung_beenden()
+                      f.Verbindung_getrennt()
+                      Bei_Dialog(Of Einstellungen)(Sub(e)
+                                                       e.rbAndere.Checked = True
+                                                       e.txtDatenbankdatei.Text = Datei
+                                                       Klicken(e, "btnVerbindung_Click")
+                                                       Assert.False(e.btnVerbindung.Enabled)
+                                                       Klicken(e, "Cancel_Button_Click")
+                                                   End Sub)
+                      Klicken(f, "EinstellungenToolStripMenuItem_Click")
+                      Assert.Equal(ConnectionState.Open, f.locConnection.State)
+                      Assert.True(f.btnVokabeln_einlesen.Enabled)
+                      Assert.Equal(New String() {"Es konnte keine Verbindung zur Datenbank hergestellt werden."}, Meldungen)
+                  End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Vokabel_IDs_einlesen_nimmt_fällige_Fächer_vor_Fach_0()
         Dim Datei As String = Neue_Datenbank()
         Dim Fällig As Integer = Wort(Datei, "house", "Haus", 3, Tage_her:=8)

@@ -178,8 +178,10 @@ Public Class HauptfensterTests
     <Fact>
     Public Sub Beenden_wartet_auf_offene_Fenster_und_behält_den_Erinnerungsschalter()
         Neue_Datenbank()
+        Dim Beendet As Form1 = Nothing
         Ausführen(Sub()
                       Dim f As Form1 = Verbundenes_Hauptfenster()
+                      Beendet = f
                       Klicken(f, "VokabellisteBearbeitenToolStripMenuItem_Click")
                       Klicken(f, "tsmiBeenden_Click")
                       Assert.Equal(New String() {"Schließen Sie bitte zuerst alle geöffneten Fenster."}, Meldungen)
@@ -194,6 +196,8 @@ Public Class HauptfensterTests
                   End Sub)
         Assert.Equal("Erinnerung Aus", MySettings.Default.tsmiErinnerung)
         Auf_Programmende_warten()
+        ' Das beendete Fenster gibt sein Symbol im Infobereich frei, solange die Anzeige noch läuft.
+        Ausführen(Sub() Beendet.Dispose())
         ' Beim nächsten Start steht der Schalter wieder so.
         Ausführen(Sub()
                       Dim f As Form1 = MyProject.Forms.Form1
