@@ -42,11 +42,12 @@ Public Class NeueVokabelnEinkopieren
             Row -= 1
         Loop
 
-        DialogResult = System.Windows.Forms.DialogResult.OK
         dgvNew_Vokabeln.RowCount = 1
-        ' Setting ReadOnly before Close stops FormClosing from asking again.
+        ' Setting ReadOnly before DialogResult and Close stops FormClosing from asking again; under Mono
+        ' setting DialogResult on a modal form already closes it.
         dgvNew_Vokabeln.ReadOnly = True
         Fehler = False
+        DialogResult = System.Windows.Forms.DialogResult.OK
 
         Me.Close()
     End Sub

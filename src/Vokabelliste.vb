@@ -52,8 +52,40 @@ Public Class Vokabelliste
         Speichern()
     End Sub
 
+    ''' <summary>
+    ''' Zahl der Zeilen der Bindung vor dem Einkopieren, solange eingefügt wird; sonst -1.
+    ''' </summary>
+    Private Zeilen_vor_dem_Einkopieren As Integer = -1
+
+    ''' <summary>
+    ''' Monos DataGridView verträgt keine neuen Zeilen, die die Bindung anlegt (AddNew). Während des
+    ''' Einkopierens ist das Gitter darum ungebunden: jede neue Zeile der Bindung bekommt dort eine Zeile,
+    ''' deren Werte danach in die neuen Vokabeln übernommen werden.
+    ''' </summary>
     Private Sub btnEinkopieren_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEinkopieren.Click
+        Me.dgvVokabeln.EndEdit()
+        Me.VokabelnBindingSource.EndEdit()
+        Zeilen_vor_dem_Einkopieren = Me.VokabelnBindingSource.Count
+        Me.dgvVokabeln.DataSource = Nothing
         NeueVokabelnEinkopieren.ShowDialog()
+        Me.VokabelnBindingSource.EndEdit()
+        For Zeile As Integer = 0 To Me.VokabelnBindingSource.Count - Zeilen_vor_dem_Einkopieren - 1
+            Dim Vokabel As DataRowView = CType(Me.VokabelnBindingSource(Zeilen_vor_dem_Einkopieren + Zeile), DataRowView)
+            For Each Zelle As DataGridViewCell In Me.dgvVokabeln.Rows(Zeile).Cells
+                If Zelle.Value IsNot Nothing Then Vokabel(Zelle.OwningColumn.DataPropertyName) = Zelle.Value
+            Next
+            Vokabel.EndEdit()
+        Next
+        Zeilen_vor_dem_Einkopieren = -1
+        Me.dgvVokabeln.Rows.Clear()
+        Me.dgvVokabeln.DataSource = Me.VokabelnBindingSource
+    End Sub
+
+    Private Sub VokabelnBindingSource_ListChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ListChangedEventArgs) Handles VokabelnBindingSource.ListChanged
+        If Zeilen_vor_dem_Einkopieren < 0 Then Exit Sub
+        While Me.dgvVokabeln.RowCount - 1 < Me.VokabelnBindingSource.Count - Zeilen_vor_dem_Einkopieren
+            Me.dgvVokabeln.Rows.Add()
+        End While
     End Sub
 
     Private Sub Vokabelliste_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing

@@ -74,8 +74,9 @@ Public Class VokabellisteTests
     End Sub
 
     <Fact>
-    Public Sub Einkopieren_teilt_Zeilen_und_Spalten_nach_Wortart_Englisch_Deutsch()
-        Neue_Datenbank()
+    Public Sub Einkopieren_teilt_Zeilen_und_Spalten_und_übernimmt_sie()
+        Dim Datei As String = Neue_Datenbank()
+        Wort(Datei, "tree", "Baum", 2, Tage_her:=1)
         Ausführen(Sub()
                       Dim l As Vokabelliste = Geöffnete_Liste(Verbundenes_Hauptfenster())
                       Bei_Dialog(Of NeueVokabelnEinkopieren)(
@@ -87,16 +88,20 @@ Public Class VokabellisteTests
                               Klicken(d, "btnEinfügen_Click")
                               Assert.Equal(3, d.dgvNew_Vokabeln.RowCount)
                               Assert.Equal(2, d.dgvNew_Vokabeln.Rows(0).Cells(0).Value)
-                              Assert.Equal("go", d.dgvNew_Vokabeln.Rows(0).Cells(1).Value)
                               Assert.Equal("gehen / laufen", d.dgvNew_Vokabeln.Rows(0).Cells(2).Value)
                               Assert.Equal(1, d.dgvNew_Vokabeln.Rows(1).Cells(0).Value)
-                              Assert.Equal("Haus", d.dgvNew_Vokabeln.Rows(1).Cells(2).Value)
-                              Meldung_beantworten(DialogResult.No)
-                              d.Close()
+                              Klicken(d, "OK_Button_Click")
                           End Sub)
                       Klicken(l, "btnEinkopieren_Click")
-                      Assert.Equal("Wollen Sie die neuen Vokabeln übernehmen?", Meldungen(0))
+                      Assert.Equal("house", l.VokabellisteDataSet.Vokabeln(l.VokabellisteDataSet.Vokabeln.Count - 1).Englisch)
+                      Assert.False(l.gespeichert)
+                      Klicken(l, "btnSpeichern_Click")
+                      Assert.Empty(Meldungen)
                   End Sub)
+        Dim Zeilen As List(Of Object()) = Sql(Datei, "SELECT Wortart_ID, Englisch, Deutsch, Fach_En, Wdh_De FROM Vokabeln ORDER BY Vokabel_ID")
+        Assert.Equal(3, Zeilen.Count)
+        Assert.Equal(New Object() {2, "go", "gehen / laufen", "0", "0"}, Zeilen(1))
+        Assert.Equal(New Object() {1, "house", "Haus", "0", "0"}, Zeilen(2))
     End Sub
 
     <Fact>
