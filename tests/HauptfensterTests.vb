@@ -149,6 +149,24 @@ Public Class HauptfensterTests
     End Sub
 
     <Fact>
+    Public Sub Ein_fehlender_Gong_meldet_den_Soundfehler()
+        Dim Datei As String = Neue_Datenbank()
+        Wort(Datei, "house", "Haus", 0)
+        MySettings.Default.numErinnerungsverspätung = 0
+        ' Im Testlauf ist das Programmverzeichnis (My.Application.Info) das des Testläufers: dort fehlt Gong.wav.
+        Assert.False(File.Exists(Path.Combine(My.Application.Info.DirectoryPath, "Gong.wav")))
+        Ausführen(Sub()
+                      Dim f As Form1 = Verbundenes_Hauptfenster()
+                      f.Timer.Enabled = False
+                      f.Hide()
+                      Bei_Dialog(Of Abfrage_bereit)(Sub(d) Klicken(d, "btnAbfrage_nicht_starten_Click"))
+                      Aufrufen(f, "Timer_Tick", f.Timer, EventArgs.Empty)
+                      Assert.False(CBool(Feld(f, "Soundfehler")))
+                  End Sub)
+        Assert.StartsWith("Erinnerungssound konnte nicht abgespielt werden.", Meldungen(0))
+    End Sub
+
+    <Fact>
     Public Sub Infobereich_zeigt_den_nächsten_Termin_und_öffnet_das_Fenster()
         Dim Datei As String = Neue_Datenbank()
         Ausführen(Sub()
