@@ -7,12 +7,16 @@ cd "$(dirname "$0")"
 mkdir -p /etc/mono/registry/LocalMachine/software/microsoft/windows/currentversion/run
 dotnet build tests/EnglischVokabelLernprogramm.Tests.vbproj -nologo -v quiet
 packages=$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')
+# The runner goes beside the tests, so that the program's folder (My.Application.Info) holds
+# Gong.wav and Hilfe\index.htm as it does when the program runs.
+cp "$packages/xunit.runner.console/2.9.3/tools/net48/"* tests/bin/Debug/net48/
 home=$(mktemp -d)
 trap 'rm -rf "$home"' EXIT
 status=0
-HOME="$home" MONO_IOMAP=all NTLM_USER_FILE="$PWD/stubs/ntlm_user" \
+# BROWSER: the help page that xdg-open gets is not shown during tests.
+HOME="$home" BROWSER=true MONO_IOMAP=all NTLM_USER_FILE="$PWD/stubs/ntlm_user" \
   xvfb-run -a -s "-screen 0 1280x800x24" \
-  mono "$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
+  mono tests/bin/Debug/net48/xunit.console.exe \
   tests/bin/Debug/net48/EnglischVokabelLernprogramm.Tests.dll -parallel none -noappdomain "$@" | tee "$home/log" || status=$?
 # The runner's summary decides, as a plain closing line: Mono may still fail while it shuts Windows
 # Forms down after the last test (a tray icon's finalizer), which is no test result.

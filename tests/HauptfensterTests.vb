@@ -55,13 +55,13 @@ Public Class HauptfensterTests
                       Assert.True(f.cbDeutsch.Checked)
                       Taste(f, "Form1_KeyDown", f, Keys.F1)
                   End Sub)
-        ' F1 öffnet die Hilfe; Monos Process.Start öffnet hier kein Dokument und meldet den Fehler.
-        Assert.Equal(New String() {"Keine Hilfsdateien gefunden."}, Meldungen)
+        ' F1 übergibt die Hilfe an xdg-open; ein Fehler käme als Meldung.
+        Assert.Empty(Meldungen)
     End Sub
 
     <Fact>
     Public Sub Hilfe_meldet_eine_fehlende_Hilfedatei()
-        Dim Hilfe As String = Path.Combine(Path.GetDirectoryName(GetType(Form1).Assembly.Location), "Hilfe")
+        Dim Hilfe As String = Path.Combine(My.Application.Info.DirectoryPath, "Hilfe")
         Directory.Move(Hilfe, Hilfe & ".weg")
         Try
             Ausführen(Sub() Klicken(MyProject.Forms.Form1, "HilfeToolStripMenuItem2_Click"))
@@ -153,16 +153,21 @@ Public Class HauptfensterTests
         Dim Datei As String = Neue_Datenbank()
         Wort(Datei, "house", "Haus", 0)
         MySettings.Default.numErinnerungsverspätung = 0
-        ' Im Testlauf ist das Programmverzeichnis (My.Application.Info) das des Testläufers: dort fehlt Gong.wav.
-        Assert.False(File.Exists(Path.Combine(My.Application.Info.DirectoryPath, "Gong.wav")))
-        Ausführen(Sub()
-                      Dim f As Form1 = Verbundenes_Hauptfenster()
-                      f.Timer.Enabled = False
-                      f.Hide()
-                      Bei_Dialog(Of Abfrage_bereit)(Sub(d) Klicken(d, "btnAbfrage_nicht_starten_Click"))
-                      Aufrufen(f, "Timer_Tick", f.Timer, EventArgs.Empty)
-                      Assert.False(CBool(Feld(f, "Soundfehler")))
-                  End Sub)
+        Dim Gong As String = Path.Combine(My.Application.Info.DirectoryPath, "Gong.wav")
+        File.Move(Gong, Gong & ".weg")
+        Try
+            Ausführen(Sub()
+                          Dim f As Form1 = Verbundenes_Hauptfenster()
+                          f.Timer.Enabled = False
+                          f.Hide()
+                          Bei_Dialog(Of Abfrage_bereit)(Sub(d) Klicken(d, "btnAbfrage_nicht_starten_Click"))
+                          Aufrufen(f, "Timer_Tick", f.Timer, EventArgs.Empty)
+                          ' Nach dem Dialog wird der Gong wieder versucht.
+                          Assert.False(CBool(Feld(f, "Soundfehler")))
+                      End Sub)
+        Finally
+            File.Move(Gong & ".weg", Gong)
+        End Try
         Assert.StartsWith("Erinnerungssound konnte nicht abgespielt werden.", Meldungen(0))
     End Sub
 
