@@ -151,7 +151,7 @@ Public Class Datenbank
                 Case "int" : t.Byte1(&H26) : t.Byte1(4)
                 Case "bigint" : t.Byte1(&H26) : t.Byte1(8)
                 Case "float" : t.Byte1(&H6D) : t.Byte1(8)
-                Case Else : t.Byte1(&HE7) : t.UShort2(8000) : t.Bytes(New Byte() {&H9, &H4, &HD0, &H0, &H34})
+                Case Else : t.Byte1(&HE7) : t.UShort2(8000) : t.Bytes(TdsVerbindung.Sortierung)
             End Select
             t.BText(Namen(i))
         Next

@@ -9,7 +9,7 @@ Public Class TdsVerbindung
     Private Paketnummer As Byte
 
     Private Const PaketGröße As Integer = 4096
-    Private Shared ReadOnly Sortierung() As Byte = {&H9, &H4, &HD0, &H0, &H34}
+    Friend Shared ReadOnly Sortierung() As Byte = {&H9, &H4, &HD0, &H0, &H34}
 
     Public Sub New(ByVal Strom As Stream, ByVal Server As SqlExpressServer, ByVal Ist_Benutzerinstanz As Boolean)
         Me.Strom = Strom
