@@ -44,7 +44,7 @@ Partial Public Class Form1
 
         ' Only A–Z (key codes 65–90) can end a combination, and only when at least one modifier is
         ' already held.
-        If e.KeyValue >= 65 And e.KeyValue <= 90 And Letter = 0 And (Control = True Or Alt = True Or Shift = True Or LWin = True Or RWin = True) Then
+        If e.KeyCode >= 65 And e.KeyCode <= 90 And Letter = 0 And (Control = True Or Alt = True Or Shift = True Or LWin = True Or RWin = True) Then
             Kombination &= e.KeyCode.ToString
             Letter = True
         End If

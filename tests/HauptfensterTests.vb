@@ -44,13 +44,14 @@ Public Class HauptfensterTests
     Public Sub Gespeicherte_Tastenkombination_und_F1_wirken_im_Hauptfenster()
         Ausführen(Sub()
                       Dim f As Form1 = MyProject.Forms.Form1
-                      For Each k As Keys In New Keys() {Keys.ControlKey, Keys.ShiftKey, Keys.C}
+                      ' Wie ein echter Tastendruck: gehaltene Umschalttasten stehen in den Tastendaten.
+                      For Each k As Keys In New Keys() {Keys.ControlKey Or Keys.Control, Keys.ShiftKey Or Keys.Shift Or Keys.Control, Keys.C Or Keys.Shift Or Keys.Control}
                           Taste(f, "Form1_KeyDown", f, k)
                       Next
-                      Taste(f, "Form1_KeyUp", f, Keys.C)
+                      Taste(f, "Form1_KeyUp", f, Keys.C Or Keys.Shift Or Keys.Control)
                       Assert.True(f.cbDeutsch.Checked)
                       ' Ohne Buchstaben ist es keine Kombination.
-                      Taste(f, "Form1_KeyDown", f, Keys.ControlKey)
+                      Taste(f, "Form1_KeyDown", f, Keys.ControlKey Or Keys.Control)
                       Taste(f, "Form1_KeyUp", f, Keys.ControlKey)
                       Assert.True(f.cbDeutsch.Checked)
                       Taste(f, "Form1_KeyDown", f, Keys.F1)
