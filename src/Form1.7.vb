@@ -246,18 +246,18 @@ Partial Public Class Form1
             Feld(9) = txtEng10.Text
             Call Eingabe_prüfen(Englisch, Feld)
         End If
-        ' And binds before Or. Modes 0 and 2 store the first attempt, and mode 1 stores only the
-        ' second attempt.
-        If zweiter_Versuch = False And My.Settings.cmbFalsche_Vokabel = 0 Or zweiter_Versuch = False And My.Settings.cmbFalsche_Vokabel = 2 Then
-            Call Datenbank_aktuallisieren(Wiederholung, Vok_IDs, Richtig)
-        ElseIf zweiter_Versuch = True And My.Settings.cmbFalsche_Vokabel = 1 Then
-            Call Datenbank_aktuallisieren(Wiederholung, Vok_IDs, Richtig)
-        End If
-        Call inaktive_Zeilen_deaktivieren()
         alle_richtig = True
         For i = 0 To 9
             If Richtig(i) = False And Vok_IDs(i) <> 0 Then alle_richtig = False
         Next
+        ' And binds before Or. Modes 0 and 2 store the first attempt, and mode 1 stores the
+        ' second attempt, or the first when all rows are right and no second try follows.
+        If zweiter_Versuch = False And My.Settings.cmbFalsche_Vokabel = 0 Or zweiter_Versuch = False And My.Settings.cmbFalsche_Vokabel = 2 Then
+            Call Datenbank_aktuallisieren(Wiederholung, Vok_IDs, Richtig)
+        ElseIf (zweiter_Versuch = True Or alle_richtig = True) And My.Settings.cmbFalsche_Vokabel = 1 Then
+            Call Datenbank_aktuallisieren(Wiederholung, Vok_IDs, Richtig)
+        End If
+        Call inaktive_Zeilen_deaktivieren()
         ' Mode 2 never gives a second try. Otherwise the batch ends when all rows are right or the
         ' second try is finished.
         If My.Settings.cmbFalsche_Vokabel = 2 Or alle_richtig = True Or zweiter_Versuch = True Then
@@ -265,6 +265,7 @@ Partial Public Class Form1
                 MessageBox.Show("Alle Vokabeln abgefragt.", "Englisch Vokabel Lernprogramm", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 btnVokabeln_einlesen.Text = "Vokabeln einlesen"
                 cbDeutsch.Enabled = True
+                btnAbfrage_abbrechen.Enabled = False
                 Call nächstes_Abfragedatum_bestimmen()
                 ' Re-arms the reminder countdown after a completed run.
                 GongTimer = 0

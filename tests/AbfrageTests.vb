@@ -89,6 +89,31 @@ Public Class AbfrageTests
     End Sub
 
     <Fact>
+    Public Sub Neuer_Versuch_mit_Wertung_speichert_ein_ganz_richtiges_Paket_und_das_Ende_gibt_Einstellungen_und_Liste_frei()
+        Dim Datei As String = Neue_Datenbank()
+        Wort(Datei, "house", "Haus", 0)
+        ' Fach 7: nur noch Wiederholung.
+        Wort(Datei, "tree", "Baum", 7, Tage_her:=1, Wdh:=2)
+        MySettings.Default.cmbFalsche_Vokabel = 1
+        Ausführen(Sub()
+                      Dim f As Form1 = Verbundenes_Hauptfenster()
+                      Klicken(f, "btnVokabeln_einlesen_Click")
+                      Antworten_eintragen(f, New Dictionary(Of String, String) From {{"Haus", "house"}, {"Baum", "tree"}})
+                      Klicken(f, "btnEingabe_prüfen_Click")
+                      Assert.Equal(New String() {"Alle Vokabeln abgefragt."}, Meldungen)
+                      ' Die Abfrage ist vorbei: Einstellungen und Vokabelliste öffnen sich.
+                      Assert.False(f.btnAbfrage_abbrechen.Enabled)
+                      Bei_Dialog(Of Einstellungen)(Sub(e) Klicken(e, "Cancel_Button_Click"))
+                      Klicken(f, "EinstellungenToolStripMenuItem_Click")
+                      Klicken(f, "VokabellisteBearbeitenToolStripMenuItem_Click")
+                      Assert.True(MyProject.Forms.Vokabelliste.Visible)
+                      Assert.Equal(1, Meldungen.Count)
+                  End Sub)
+        Assert.Equal("1", Sql(Datei, "SELECT Fach_En FROM Vokabeln WHERE Englisch = 'house' AND Datum_letzte_Abfrage_En IS NOT NULL")(0)(0))
+        Assert.Equal("3", Sql(Datei, "SELECT Wdh_En FROM Vokabeln WHERE Englisch = 'tree'")(0)(0))
+    End Sub
+
+    <Fact>
     Public Sub Abfrage_abbrechen_leert_die_Felder_und_fragt_beim_Schließen_nach()
         Dim Datei As String = Neue_Datenbank()
         Wort(Datei, "house", "Haus", 0)
