@@ -208,6 +208,16 @@ Public Class NeueVokabelnEinkopieren
         End If
     End Sub
 
+    ''' <summary>
+    ''' Monos Auswahlliste im Gitter zeigt die Nummer der Wortart; gezeigt wird ihr Name.
+    ''' </summary>
+    Private Sub dgvNew_Vokabeln_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles dgvNew_Vokabeln.CellFormatting
+        If e.ColumnIndex = 0 AndAlso TypeOf e.Value Is Integer AndAlso VokabellisteDataSet.Wortart.FindByWortart_ID(CInt(e.Value)) IsNot Nothing Then
+            e.Value = VokabellisteDataSet.Wortart.FindByWortart_ID(CInt(e.Value)).Wortart.Trim()
+            e.FormattingApplied = True
+        End If
+    End Sub
+
     Private Function Error_Search(ByRef Liste As DataGridView) As Boolean
         Dim Column As Byte
         Dim Row As UInt16

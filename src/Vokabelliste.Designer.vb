@@ -68,6 +68,7 @@ Partial Class Vokabelliste
         '
         'dgvVokabeln
         '
+        Me.dgvVokabeln.AllowUserToAddRows = False
         Me.dgvVokabeln.AutoGenerateColumns = False
         Me.dgvVokabeln.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgvVokabeln.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.cmbWortart, Me.EnglischDataGridViewTextBoxColumn, Me.DeutschDataGridViewTextBoxColumn, Me.HinweisDataGridViewTextBoxColumn, Me.Fach_EnDataGridViewTextBoxColumn, Me.Fach_DeDataGridViewTextBoxColumn, Me.Datum_letzte_Abfrage_EnDataGridViewTextBoxColumn, Me.Datum_letzte_Abfrage_DeDataGridViewTextBoxColumn, Me.Wdh_EnDataGridViewTextBoxColumn, Me.Wdh_DeDataGridViewTextBoxColumn})

@@ -15,16 +15,22 @@ Public Class Vokabelliste
         Try
             Me.WortartTableAdapter.Fill(Me.VokabellisteDataSet.Wortart)
             Me.VokabelnTableAdapter.Fill(Me.VokabellisteDataSet.Vokabeln)
-            ' Monos Gitter übernimmt die gelesenen Zeilen erst, wenn es neu gebunden wird.
-            Me.dgvVokabeln.DataSource = Nothing
-            Me.dgvVokabeln.DataSource = Me.VokabelnBindingSource
         Catch ex As Exception
             MessageBox.Show("Es konnten keine Daten eingelesen werden.", "Englisch Vokabel Lernprogramm", MessageBoxButtons.OK, MessageBoxIcon.Error)
             gespeichert = True
             Me.Close()
             Exit Sub
         End Try
+        Leere_Zeile_anhängen()
         gespeichert = True
+    End Sub
+
+    ''' <summary>
+    ''' Hängt die leere Zeile an, in die ein neues Wort geschrieben wird. Sie steht für die Eingabezeile
+    ''' des Gitters, die Mono bei einer Bindung nicht beherrscht; leer bleibt sie beim Speichern weg.
+    ''' </summary>
+    Private Sub Leere_Zeile_anhängen()
+        Me.VokabellisteDataSet.Vokabeln.Rows.Add(Me.VokabellisteDataSet.Vokabeln.NewRow())
     End Sub
 
     ''' <summary>
@@ -43,6 +49,7 @@ Public Class Vokabelliste
             MessageBox.Show("Die Änderungen konnten nicht gespeichert werden." & vbLf & ex.Message, "Englisch Vokabel Lernprogramm", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return False
         End Try
+        Leere_Zeile_anhängen()
         gespeichert = True
         Form1.nächstes_Abfragedatum_bestimmen()
         Return True
@@ -52,40 +59,22 @@ Public Class Vokabelliste
         Speichern()
     End Sub
 
-    ''' <summary>
-    ''' Zahl der Zeilen der Bindung vor dem Einkopieren, solange eingefügt wird; sonst -1.
-    ''' </summary>
-    Private Zeilen_vor_dem_Einkopieren As Integer = -1
-
-    ''' <summary>
-    ''' Monos DataGridView verträgt keine neuen Zeilen, die die Bindung anlegt (AddNew). Während des
-    ''' Einkopierens ist das Gitter darum ungebunden: jede neue Zeile der Bindung bekommt dort eine Zeile,
-    ''' deren Werte danach in die neuen Vokabeln übernommen werden.
-    ''' </summary>
     Private Sub btnEinkopieren_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEinkopieren.Click
         Me.dgvVokabeln.EndEdit()
-        Me.VokabelnBindingSource.EndEdit()
-        Zeilen_vor_dem_Einkopieren = Me.VokabelnBindingSource.Count
-        Me.dgvVokabeln.DataSource = Nothing
         NeueVokabelnEinkopieren.ShowDialog()
-        Me.VokabelnBindingSource.EndEdit()
-        For Zeile As Integer = 0 To Me.VokabelnBindingSource.Count - Zeilen_vor_dem_Einkopieren - 1
-            Dim Vokabel As DataRowView = CType(Me.VokabelnBindingSource(Zeilen_vor_dem_Einkopieren + Zeile), DataRowView)
-            For Each Zelle As DataGridViewCell In Me.dgvVokabeln.Rows(Zeile).Cells
-                If Zelle.Value IsNot Nothing Then Vokabel(Zelle.OwningColumn.DataPropertyName) = Zelle.Value
-            Next
-            Vokabel.EndEdit()
-        Next
-        Zeilen_vor_dem_Einkopieren = -1
-        Me.dgvVokabeln.Rows.Clear()
-        Me.dgvVokabeln.DataSource = Me.VokabelnBindingSource
+        ' Die letzte neue Zeile der Bindung kommt in die Tabelle; sie ist die neue leere Zeile.
+        CType(Me.VokabelnBindingSource(Me.VokabelnBindingSource.Count - 1), DataRowView).EndEdit()
     End Sub
 
+    ''' <summary>
+    ''' Wird eine neue Zeile der Bindung (AddNew, beim Einkopieren) in die Tabelle übernommen, meldet die
+    ''' DataView sie noch einmal als neu, und Monos Gitter hängt eine zweite Zeile an; ein Neuaufbau
+    ''' stellt die Zeilen des Gitters wieder den Vokabeln gleich.
+    ''' </summary>
     Private Sub VokabelnBindingSource_ListChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ListChangedEventArgs) Handles VokabelnBindingSource.ListChanged
-        If Zeilen_vor_dem_Einkopieren < 0 Then Exit Sub
-        While Me.dgvVokabeln.RowCount - 1 < Me.VokabelnBindingSource.Count - Zeilen_vor_dem_Einkopieren
-            Me.dgvVokabeln.Rows.Add()
-        End While
+        If e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded AndAlso Me.dgvVokabeln.RowCount > Me.VokabelnBindingSource.Count Then
+            Me.VokabelnBindingSource.ResetBindings(False)
+        End If
     End Sub
 
     Private Sub Vokabelliste_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -101,6 +90,17 @@ Public Class Vokabelliste
 
     Private Sub dgvVokabeln_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvVokabeln.CellValueChanged
         gespeichert = False
+        If e.RowIndex = Me.dgvVokabeln.RowCount - 1 Then Leere_Zeile_anhängen()
+    End Sub
+
+    ''' <summary>
+    ''' Monos Auswahlliste im Gitter zeigt die Nummer der Wortart; gezeigt wird ihr Name.
+    ''' </summary>
+    Private Sub dgvVokabeln_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles dgvVokabeln.CellFormatting
+        If e.ColumnIndex = 0 AndAlso TypeOf e.Value Is Integer AndAlso Me.VokabellisteDataSet.Wortart.FindByWortart_ID(CInt(e.Value)) IsNot Nothing Then
+            e.Value = Me.VokabellisteDataSet.Wortart.FindByWortart_ID(CInt(e.Value)).Wortart.Trim()
+            e.FormattingApplied = True
+        End If
     End Sub
 
     Private Sub dgvVokabeln_UserDeletedRow(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowEventArgs) Handles dgvVokabeln.UserDeletedRow
@@ -108,15 +108,26 @@ Public Class Vokabelliste
     End Sub
 
     ''' <summary>
-    ''' Die gewählte Wortart wird sofort in die Zeile übernommen; Monos Auswahlliste im Gitter gibt
-    ''' sie beim Beenden der Bearbeitung nicht weiter.
+    ''' Die gewählte Wortart wird sofort in die Zeile übernommen und die Bearbeitung beendet; Monos
+    ''' Auswahlliste im Gitter liest beim Beenden den Namen als Nummer und ließe die Zelle nicht los.
     ''' </summary>
     Private Sub dgvVokabeln_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgvVokabeln.EditingControlShowing
         Dim Auswahl As ComboBox = TryCast(e.Control, ComboBox)
         If Auswahl IsNot Nothing Then
             RemoveHandler Auswahl.SelectedIndexChanged, AddressOf Wortart_gewählt
+            ' Monos Auswahlliste beginnt beim ersten Eintrag statt bei der Wortart der Zeile.
+            If Not IsDBNull(dgvVokabeln.CurrentCell.Value) Then Auswahl.SelectedValue = dgvVokabeln.CurrentCell.Value
             AddHandler Auswahl.SelectedIndexChanged, AddressOf Wortart_gewählt
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Monos Gitter beginnt die Bearbeitung beim Loslassen einer Buchstabentaste noch einmal; die
+    ''' Auswahlliste der Wortart, die die Taste schon gewählt hat, wird wieder beendet, wenn sie nicht
+    ''' aufgeklappt ist.
+    ''' </summary>
+    Private Sub dgvVokabeln_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dgvVokabeln.KeyUp
+        If dgvVokabeln.IsCurrentCellInEditMode AndAlso dgvVokabeln.CurrentCell.ColumnIndex = 0 AndAlso Not CType(dgvVokabeln.EditingControl, ComboBox).DroppedDown Then dgvVokabeln.CancelEdit()
     End Sub
 
     Private Sub Wortart_gewählt(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -124,6 +135,7 @@ Public Class Vokabelliste
         If dgvVokabeln.CurrentCell IsNot Nothing AndAlso dgvVokabeln.CurrentCell.ColumnIndex = 0 AndAlso Auswahl.SelectedValue IsNot Nothing _
             AndAlso Not Auswahl.SelectedValue.Equals(dgvVokabeln.CurrentCell.Value) Then
             dgvVokabeln.CurrentCell.Value = Auswahl.SelectedValue
+            dgvVokabeln.BeginInvoke(New MethodInvoker(Sub() dgvVokabeln.CancelEdit()))
         End If
     End Sub
 

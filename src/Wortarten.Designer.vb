@@ -55,6 +55,7 @@ Partial Class Wortarten
         '
         'dgvWortart
         '
+        Me.dgvWortart.AllowUserToAddRows = False
         Me.dgvWortart.AllowUserToDeleteRows = False
         Me.dgvWortart.AutoGenerateColumns = False
         Me.dgvWortart.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize

@@ -21,6 +21,9 @@ Public Class Wortarten
             ' database.
             Me.Validate()
             Me.WortartBindingSource.EndEdit()
+            For Each Zeile As VokabellisteDataSet.WortartRow In Me.VokabellisteDataSet.Wortart.Select("", "", DataViewRowState.Added)
+                If Zeile.IsWortartNull Then Zeile.Delete()
+            Next
             Me.WortartTableAdapter.Update(Me.VokabellisteDataSet.Wortart)
             Fehler = False
         End If
@@ -90,9 +93,6 @@ Public Class Wortarten
         Try
             Me.WortartTableAdapter.Connection.ConnectionString = "Data Source=.\SQLEXPRESS;Connect Timeout=" & My.Settings.ConnectTimeout & ";AttachDbFilename=" & My.Settings.Datenbankpfad & ";Integrated Security=True;User Instance=True"
             Me.WortartTableAdapter.Fill(Me.VokabellisteDataSet.Wortart)
-            ' Monos Gitter übernimmt die gelesenen Zeilen erst, wenn es neu gebunden wird.
-            Me.dgvWortart.DataSource = Nothing
-            Me.dgvWortart.DataSource = Me.WortartBindingSource
         Catch ex As Exception
             MessageBox.Show("Es konnten keine Daten eingelesen werden.", "Englisch Vokabel Lernprogramm", MessageBoxButtons.OK, MessageBoxIcon.Error)
             FormClose = True
@@ -100,6 +100,7 @@ Public Class Wortarten
             Exit Sub
         End Try
         FormClose = False
+        Leere_Zeile_anhängen()
         ' Only a successful load starts the form in the unchanged state.
         gespeichert = True
         Button_Clicked = False
@@ -119,6 +120,15 @@ Public Class Wortarten
     ''' </summary>
     Private Sub dgvWortart_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvWortart.CellValueChanged
         gespeichert = False
+        If e.RowIndex = dgvWortart.RowCount - 1 Then Leere_Zeile_anhängen()
+    End Sub
+
+    ''' <summary>
+    ''' Hängt die leere Zeile für eine neue Wortart an. Sie steht für die Eingabezeile des Gitters, die
+    ''' Mono bei einer Bindung nicht beherrscht; leer wird sie nicht gespeichert.
+    ''' </summary>
+    Private Sub Leere_Zeile_anhängen()
+        Me.VokabellisteDataSet.Wortart.Rows.Add(Me.VokabellisteDataSet.Wortart.NewRow())
     End Sub
 
     Private Sub dgvWortart_CellEnter(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvWortart.CellEnter

@@ -65,6 +65,17 @@ Public Module Oberfläche
         If Fehler IsNot Nothing Then ExceptionDispatchInfo.Capture(Fehler).Throw()
     End Sub
 
+    ''' <summary>Startet Arbeit auf dem Oberflächen-Thread, ohne auf ihr Ende zu warten, etwa einen modalen Dialog.</summary>
+    Public Sub Beginnen(ByVal Arbeit As Action)
+        Ausführen(Sub() Steuerung.BeginInvoke(New MethodInvoker(Sub()
+                                                                    Try
+                                                                        Arbeit()
+                                                                    Catch ex As Exception
+                                                                        Fehler_im_Dialog = ex
+                                                                    End Try
+                                                                End Sub)))
+    End Sub
+
     ''' <summary>Wartet, bis der Programmcode die Anwendung mit Application.Exit beendet hat.</summary>
     Public Sub Auf_Programmende_warten()
         Assert.True(Oberflächenthread.Join(TimeSpan.FromSeconds(10)))
@@ -154,6 +165,33 @@ Public Module Oberfläche
             Return Nothing
         End Try
     End Function
+
+    ''' <summary>
+    ''' Drückt eine Taste, wie Mono sie aus dem X-Server bekommt: WM_KEYDOWN an das Fenster mit dem
+    ''' Tastaturfokus, durch die Nachrichtenschleife des Programms (die daraus auch WM_CHAR macht),
+    ''' danach WM_KEYUP. Aufzurufen außerhalb von Ausführen.
+    ''' </summary>
+    Public Sub Drücken(ByVal Taste As Keys)
+        Dim Mono As Reflection.Assembly = GetType(Control).Assembly
+        Dim Plattform As Type = Mono.GetType("System.Windows.Forms.XplatUI")
+        Dim Nachricht As Type = Mono.GetType("System.Windows.Forms.Msg")
+        For Each Art As Integer In New Integer() {&H100, &H101}
+            Ausführen(Sub()
+                          Dim Fokus As Object = Plattform.GetMethod("GetFocus", BindingFlags.Static Or BindingFlags.NonPublic).Invoke(Nothing, Nothing)
+                          Plattform.GetMethod("PostMessage", BindingFlags.Static Or BindingFlags.NonPublic, Nothing, New Type() {GetType(IntPtr), Nachricht, GetType(IntPtr), GetType(IntPtr)}, Nothing) _
+                              .Invoke(Nothing, New Object() {Fokus, [Enum].ToObject(Nachricht, Art), New IntPtr(Taste), IntPtr.Zero})
+                      End Sub)
+            Ausführen(Sub()
+                      End Sub)
+        Next
+    End Sub
+
+    ''' <summary>Tippt Buchstaben und Leerzeichen; vbTab und vbCr stehen für Tab und Enter.</summary>
+    Public Sub Tippen(ByVal Text As String)
+        For Each Zeichen As Char In Text
+            Drücken(If(Zeichen = vbTab, Keys.Tab, If(Zeichen = vbCr, Keys.Enter, CType(AscW(Char.ToUpper(Zeichen)), Keys))))
+        Next
+    End Sub
 
     ''' <summary>Ein Klick, wie ihn der Ereignishandler bekommt.</summary>
     Public Sub Klicken(ByVal Objekt As Object, ByVal Handler As String)

@@ -11,31 +11,45 @@ Public Class VokabellisteTests
     End Function
 
     <Fact>
-    Public Sub Vokabelliste_zeigt_ändert_löscht_und_speichert()
+    Public Sub Vokabelliste_zeigt_nimmt_getippte_Wörter_auf_ändert_löscht_und_speichert()
         Dim Datei As String = Neue_Datenbank()
         Wort(Datei, "house", "Haus", 2, Tage_her:=3)
         Wort(Datei, "tree", "Baum", 0)
+        Dim l As Vokabelliste = Nothing
         Ausführen(Sub()
-                      Dim l As Vokabelliste = Geöffnete_Liste(Verbundenes_Hauptfenster())
+                      l = Geöffnete_Liste(Verbundenes_Hauptfenster())
                       Assert.True(l.Visible)
                       Dim Zeile As DataGridViewRow = l.dgvVokabeln.Rows(0)
-                      Assert.Equal(1, CInt(Zeile.Cells(0).Value))
+                      Assert.Equal("Nomen", Zeile.Cells(0).FormattedValue)
                       Assert.Equal("house", Zeile.Cells(1).Value)
                       Assert.Equal("2", Zeile.Cells(4).Value)
                       Assert.IsType(Of Date)(Zeile.Cells(6).Value)
                       Assert.Equal("0", Zeile.Cells(8).Value)
                       Assert.True(l.gespeichert)
-
-                      Zeile.Cells(2).Value = "Gebäude"
+                      ' Klicks in die Wortart der leeren letzten Zeile, dann auf "Verb" in ihrer Liste.
+                      l.dgvVokabeln.Focus()
+                      l.dgvVokabeln.CurrentCell = l.dgvVokabeln.Rows(2).Cells(0)
+                      l.dgvVokabeln.BeginEdit(True)
+                      CType(l.dgvVokabeln.EditingControl, ComboBox).SelectedIndex = 1
+                  End Sub)
+        ' Zwei Wörter hintereinander, mit Tab und Enter; beim zweiten wählt ein Buchstabe die Wortart.
+        Tippen(vbTab & "go" & vbTab & "gehen" & vbCr)
+        Drücken(Keys.Home)
+        Tippen("a" & vbTab & "big" & vbTab & "gross" & vbTab & "size" & vbCr)
+        Ausführen(Sub()
+                      Assert.Equal("Adjektiv", l.dgvVokabeln.Rows(3).Cells(0).FormattedValue)
                       Assert.False(l.gespeichert)
+                      l.dgvVokabeln.Rows(0).Cells(2).Value = "Gebäude"
                       l.VokabellisteDataSet.Vokabeln(1).Delete()
                       Klicken(l, "btnSpeichern_Click")
                       Assert.True(l.gespeichert)
                       Assert.Empty(Meldungen)
                   End Sub)
-        Dim Zeilen As List(Of Object()) = Sql(Datei, "SELECT Englisch, Deutsch, Wortart_ID, Fach_En, Fach_De, Wdh_En FROM Vokabeln ORDER BY Vokabel_ID")
-        Assert.Equal(1, Zeilen.Count)
-        Assert.Equal(New Object() {"house", "Gebäude", 1, "2", "2", "0"}, Zeilen(0))
+        Dim Zeilen As List(Of Object()) = Sql(Datei, "SELECT Englisch, Deutsch, Wortart_ID, Hinweis, Fach_En, Fach_De, Wdh_En FROM Vokabeln ORDER BY Vokabel_ID")
+        Assert.Equal(3, Zeilen.Count)
+        Assert.Equal(New Object() {"house", "Gebäude", 1, DBNull.Value, "2", "2", "0"}, Zeilen(0))
+        Assert.Equal(New Object() {"go", "gehen", 2, DBNull.Value, "0", "0", "0"}, Zeilen(1))
+        Assert.Equal(New Object() {"big", "gross", 3, "size", "0", "0", "0"}, Zeilen(2))
     End Sub
 
     <Fact>
@@ -88,12 +102,17 @@ Public Class VokabellisteTests
                               Klicken(d, "btnEinfügen_Click")
                               Assert.Equal(3, d.dgvNew_Vokabeln.RowCount)
                               Assert.Equal(2, d.dgvNew_Vokabeln.Rows(0).Cells(0).Value)
+                              Assert.Equal("Verb", d.dgvNew_Vokabeln.Rows(0).Cells(0).FormattedValue)
                               Assert.Equal("gehen / laufen", d.dgvNew_Vokabeln.Rows(0).Cells(2).Value)
                               Assert.Equal(1, d.dgvNew_Vokabeln.Rows(1).Cells(0).Value)
                               Klicken(d, "OK_Button_Click")
                           End Sub)
                       Klicken(l, "btnEinkopieren_Click")
-                      Assert.Equal("house", l.VokabellisteDataSet.Vokabeln(l.VokabellisteDataSet.Vokabeln.Count - 1).Englisch)
+                      ' Die Zeilen des Gitters zeigen die Vokabeln, danach die leere Zeile für ein neues Wort.
+                      Assert.Equal(4, l.dgvVokabeln.RowCount)
+                      Assert.Equal(4, l.VokabellisteDataSet.Vokabeln.Count)
+                      Assert.Equal("house", l.dgvVokabeln.Rows(2).Cells(1).Value)
+                      Assert.Equal(DBNull.Value, l.dgvVokabeln.Rows(3).Cells(1).Value)
                       Assert.False(l.gespeichert)
                       Klicken(l, "btnSpeichern_Click")
                       Assert.Empty(Meldungen)
@@ -124,26 +143,36 @@ Public Class VokabellisteTests
                           End Sub)
                       Klicken(l, "btnEinkopieren_Click")
                       Assert.Equal("Bitte verbessern Sie zuerst die Textfelder bei denen ein Fehler angezeigt wird.", Meldungen(0))
-                      Assert.Equal(0, l.VokabellisteDataSet.Vokabeln.Count)
+                      ' Nur die leere Zeile für ein neues Wort.
+                      Assert.Equal(1, l.VokabellisteDataSet.Vokabeln.Count)
+                      Assert.True(l.VokabellisteDataSet.Vokabeln(0).IsEnglischNull)
                   End Sub)
     End Sub
 
     <Fact>
-    Public Sub Wortarten_legt_eine_neue_Wortart_an()
+    Public Sub Wortarten_legt_eine_getippte_Wortart_an()
         Dim Datei As String = Neue_Datenbank()
+        Dim f As Form1 = Nothing
+        Ausführen(Sub() f = Verbundenes_Hauptfenster())
+        Beginnen(Sub() Klicken(f, "tsmiWortarten_Click"))
         Ausführen(Sub()
-                      Dim f As Form1 = Verbundenes_Hauptfenster()
-                      Bei_Dialog(Of Wortarten)(Sub(w)
-                                                   Assert.Equal("Nomen", w.dgvWortart.Rows(0).Cells(0).Value.ToString().Trim())
-                                                   w.dgvWortart.Rows(w.dgvWortart.RowCount - 2).Cells(0).Value = "Artikel"
-                                                   Meldung_beantworten(DialogResult.Yes)
-                                                   Klicken(w, "OK_Button_Click")
-                                               End Sub)
-                      Klicken(f, "tsmiWortarten_Click")
+                      Dim w As Wortarten = MyProject.Forms.Wortarten
+                      Assert.Equal("Nomen", w.dgvWortart.Rows(0).Cells(0).Value.ToString().Trim())
+                      ' Ein Klick in die leere letzte Zeile.
+                      w.dgvWortart.Focus()
+                      w.dgvWortart.CurrentCell = w.dgvWortart.Rows(w.dgvWortart.RowCount - 1).Cells(0)
+                  End Sub)
+        Tippen("artikel" & vbCr)
+        Ausführen(Sub()
+                      Meldung_beantworten(DialogResult.Yes)
+                      Klicken(MyProject.Forms.Wortarten, "OK_Button_Click")
+                  End Sub)
+        Ausführen(Sub()
                       Assert.StartsWith("Einträge in dieser Liste können nicht mehr nachträglich gelöscht werden!", Meldungen(0))
                       Dim l As Vokabelliste = Geöffnete_Liste(f)
-                      Assert.Equal("Artikel", l.VokabellisteDataSet.Wortart(6).Wortart)
+                      Assert.Equal("artikel", l.VokabellisteDataSet.Wortart(6).Wortart)
                   End Sub)
-        Assert.Equal("Artikel", Sql(Datei, "SELECT Wortart FROM Wortart WHERE Wortart_ID = 7")(0)(0))
+        Assert.Equal("artikel", Sql(Datei, "SELECT Wortart FROM Wortart WHERE Wortart_ID = 7")(0)(0))
+        Assert.Equal(1L, Sql(Datei, "SELECT count(*) FROM Wortart WHERE Wortart_ID > 6")(0)(0))
     End Sub
 End Class
