@@ -183,16 +183,19 @@ Partial Public Class Form1
             MessageBox.Show("Schließen Sie bitte zuerst alle geöffneten Fenster.", "Englisch Vokabel Lernprogramm", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If
-        ' A waiting query prompt is declined first by clicking btnAbfrage_nicht_starten.
+        ' A waiting query prompt is declined first by clicking btnAbfrage_nicht_starten. Its
+        ' ShowDialog in Timer_Tick then returns and ends the program there: under Mono an exit from
+        ' inside the prompt's own message loop does not end it.
         If Abfrage_bereit.Visible Then 'Prüfen ob Abfrage läuft
             Abfrage_bereit.btnAbfrage_nicht_starten.PerformClick()
+            Beenden_nach_Abfrage_bereit = True
         End If
 
         GongTimer = 0 'GongTimer stoppen
         NotifyIcon.Visible = False 'Notifyicon verstecken
         SQL_Verbindung_beenden()
         My.Settings.tsmiErinnerung = tsmiErinnerung.Text 'Text Menüeinträge Timer ein / aus 
-        Application.Exit() 'Anwendung beenden
+        If Not Beenden_nach_Abfrage_bereit Then Application.Exit() 'Anwendung beenden
 
     End Sub
     Public Sub Restore()

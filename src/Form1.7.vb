@@ -412,6 +412,10 @@ Partial Public Class Form1
                 ' re-entered tick from calling ShowDialog a second time.
                 If Abfrage_bereit.Created = False Then
                     Dialog_Result = Abfrage_bereit.ShowDialog
+                    If Beenden_nach_Abfrage_bereit Then
+                        Application.Exit()
+                        Exit Sub
+                    End If
                     ' A failed sound is suppressed only until the reminder dialog closes. After
                     ' that, playback is tried again.
                     Soundfehler = False

@@ -187,6 +187,10 @@ Partial Public Class Form1
     Friend Verzögern As Boolean = True
     Private Deutsch_Abfrage As Boolean
     Private Dialog_Result As Int16
+    ''' <summary>
+    ''' Set by Shutdown when it declined the open Abfrage_bereit; Timer_Tick ends the program after it.
+    ''' </summary>
+    Private Beenden_nach_Abfrage_bereit As Boolean
     Private alle_richtig As Boolean
     Private keine_Vok_En As Boolean
     Private keine_Vok_De As Boolean

@@ -200,21 +200,29 @@ Public Class HauptfensterTests
     End Sub
 
     <Fact>
-    Public Sub Beenden_wartet_auf_offene_Fenster_und_behält_den_Erinnerungsschalter()
-        Neue_Datenbank()
+    Public Sub Beenden_wartet_auf_offene_Fenster_endet_auch_bei_offener_Erinnerung_und_behält_den_Erinnerungsschalter()
+        Dim Datei As String = Neue_Datenbank()
+        Wort(Datei, "house", "Haus", 0)
+        MySettings.Default.numErinnerungsverspätung = 0
+        MySettings.Default.cbSounds_abspielen = False
         Dim Beendet As Form1 = Nothing
         Ausführen(Sub()
                       Dim f As Form1 = Verbundenes_Hauptfenster()
                       Beendet = f
+                      f.Timer.Enabled = False
                       Klicken(f, "VokabellisteBearbeitenToolStripMenuItem_Click")
                       Klicken(f, "tsmiBeenden_Click")
                       Assert.Equal(New String() {"Schließen Sie bitte zuerst alle geöffneten Fenster."}, Meldungen)
                       Assert.True(f.Visible)
                       MyProject.Forms.Vokabelliste.Close()
-                      Klicken(f, "tsmiErinnerung_Click")
-                      Assert.Equal("Erinnerung Aus", f.tsmiErinnerung.Text)
                       Dim Verbindung As SqlClient.SqlConnection = f.locConnection
-                      Klicken(f, "BeendenToolStripMenuItem_Click")
+                      ' Im Infobereich, während die Erinnerung wartet: Erinnerung aus, dann Beenden.
+                      f.Hide()
+                      Bei_Dialog(Of Abfrage_bereit)(Sub(d)
+                                                        Klicken(f, "tsmiErinnerung_Click")
+                                                        Klicken(f, "tsmiBeenden_Click")
+                                                    End Sub)
+                      Aufrufen(f, "Timer_Tick", f.Timer, EventArgs.Empty)
                       Assert.Equal(ConnectionState.Closed, Verbindung.State)
                       Assert.False(f.NotifyIcon.Visible)
                   End Sub)
