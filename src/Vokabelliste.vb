@@ -115,8 +115,8 @@ Public Class Vokabelliste
         Dim Auswahl As ComboBox = TryCast(e.Control, ComboBox)
         If Auswahl IsNot Nothing Then
             RemoveHandler Auswahl.SelectedIndexChanged, AddressOf Wortart_gewählt
-            ' Monos Auswahlliste beginnt beim ersten Eintrag statt bei der Wortart der Zeile.
-            If Not IsDBNull(dgvVokabeln.CurrentCell.Value) Then Auswahl.SelectedValue = dgvVokabeln.CurrentCell.Value
+            ' Monos Auswahlliste beginnt beim ersten Eintrag statt bei der Wortart der Zeile (oder keiner).
+            If IsDBNull(dgvVokabeln.CurrentCell.Value) Then Auswahl.SelectedIndex = -1 Else Auswahl.SelectedValue = dgvVokabeln.CurrentCell.Value
             AddHandler Auswahl.SelectedIndexChanged, AddressOf Wortart_gewählt
         End If
     End Sub

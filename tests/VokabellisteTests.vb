@@ -26,18 +26,21 @@ Public Class VokabellisteTests
                       Assert.IsType(Of Date)(Zeile.Cells(6).Value)
                       Assert.Equal("0", Zeile.Cells(8).Value)
                       Assert.True(l.gespeichert)
-                      ' Klicks in die Wortart der leeren letzten Zeile, dann auf "Verb" in ihrer Liste.
+                      ' Ein Klick in die Wortart der leeren letzten Zeile.
                       l.dgvVokabeln.Focus()
                       l.dgvVokabeln.CurrentCell = l.dgvVokabeln.Rows(2).Cells(0)
+                  End Sub)
+        ' Zwei Wörter hintereinander, mit Tab und Enter. Beim ersten wählt ein Buchstabe die Wortart,
+        ' die erste der Liste; beim zweiten ein Klick in die Zelle und auf "Verb" in ihrer Liste.
+        Tippen("n" & vbTab & "sun" & vbTab & "sonne" & vbTab & "stern" & vbCr)
+        Drücken(Keys.Home)
+        Ausführen(Sub()
                       l.dgvVokabeln.BeginEdit(True)
                       CType(l.dgvVokabeln.EditingControl, ComboBox).SelectedIndex = 1
                   End Sub)
-        ' Zwei Wörter hintereinander, mit Tab und Enter; beim zweiten wählt ein Buchstabe die Wortart.
         Tippen(vbTab & "go" & vbTab & "gehen" & vbCr)
-        Drücken(Keys.Home)
-        Tippen("a" & vbTab & "big" & vbTab & "gross" & vbTab & "size" & vbCr)
         Ausführen(Sub()
-                      Assert.Equal("Adjektiv", l.dgvVokabeln.Rows(3).Cells(0).FormattedValue)
+                      Assert.Equal("Nomen", l.dgvVokabeln.Rows(2).Cells(0).FormattedValue)
                       Assert.False(l.gespeichert)
                       l.dgvVokabeln.Rows(0).Cells(2).Value = "Gebäude"
                       l.VokabellisteDataSet.Vokabeln(1).Delete()
@@ -48,8 +51,8 @@ Public Class VokabellisteTests
         Dim Zeilen As List(Of Object()) = Sql(Datei, "SELECT Englisch, Deutsch, Wortart_ID, Hinweis, Fach_En, Fach_De, Wdh_En FROM Vokabeln ORDER BY Vokabel_ID")
         Assert.Equal(3, Zeilen.Count)
         Assert.Equal(New Object() {"house", "Gebäude", 1, DBNull.Value, "2", "2", "0"}, Zeilen(0))
-        Assert.Equal(New Object() {"go", "gehen", 2, DBNull.Value, "0", "0", "0"}, Zeilen(1))
-        Assert.Equal(New Object() {"big", "gross", 3, "size", "0", "0", "0"}, Zeilen(2))
+        Assert.Equal(New Object() {"sun", "sonne", 1, "stern", "0", "0", "0"}, Zeilen(1))
+        Assert.Equal(New Object() {"go", "gehen", 2, DBNull.Value, "0", "0", "0"}, Zeilen(2))
     End Sub
 
     <Fact>
