@@ -22,8 +22,8 @@ Public Class NeueVokabelnEinkopieren
         ' RowCount - 1 skips the grid's last row, which holds no data.
         Do While Row < dgvNew_Vokabeln.RowCount - 1
             Vokabelliste.VokabelnBindingSource.AddNew()
-            ' The row created by AddNew is the second to last in the main grid. Columns 4, 5, 8
-            ' and 9 are set to 0.
+            ' The second to last row in the main grid is the list's empty row; the row created by
+            ' AddNew becomes the next empty row. Columns 4, 5, 8 and 9 are set to 0.
             Vokabelliste.dgvVokabeln.Rows(Vokabelliste.dgvVokabeln.RowCount - 2).Cells(4).Value = 0
             Vokabelliste.dgvVokabeln.Rows(Vokabelliste.dgvVokabeln.RowCount - 2).Cells(5).Value = 0
             Vokabelliste.dgvVokabeln.Rows(Vokabelliste.dgvVokabeln.RowCount - 2).Cells(8).Value = 0
