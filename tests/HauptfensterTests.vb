@@ -10,6 +10,13 @@ Public Class HauptfensterTests
         Aufrufen(Formular, Handler, Sender, New KeyEventArgs(Taste))
     End Sub
 
+    ''' <summary>Ein fälliges Wort in Fach 0; die Erinnerung kommt ohne Verspätung und ohne Ton.</summary>
+    Private Shared Sub Fällige_Erinnerung_ohne_Ton()
+        Wort(Neue_Datenbank(), "house", "Haus", 0)
+        MySettings.Default.numErinnerungsverspätung = 0
+        MySettings.Default.cbSounds_abspielen = False
+    End Sub
+
     <Fact>
     Public Sub Tastenkombinationen_nehmen_neue_auf_und_weisen_doppelte_ab()
         Ausführen(Sub()
@@ -98,10 +105,7 @@ Public Class HauptfensterTests
 
     <Fact>
     Public Sub Erinnerung_startet_die_Abfrage_in_der_fälligen_Richtung()
-        Dim Datei As String = Neue_Datenbank()
-        Wort(Datei, "house", "Haus", 0)
-        MySettings.Default.numErinnerungsverspätung = 0
-        MySettings.Default.cbSounds_abspielen = False
+        Fällige_Erinnerung_ohne_Ton()
         Ausführen(Sub()
                       Dim f As Form1 = Verbundenes_Hauptfenster()
                       f.Timer.Enabled = False
@@ -119,10 +123,7 @@ Public Class HauptfensterTests
 
     <Fact>
     Public Sub Jetzt_nicht_erinnert_später_oder_nicht_mehr_und_die_Verspätung_schiebt_auf()
-        Dim Datei As String = Neue_Datenbank()
-        Wort(Datei, "house", "Haus", 0)
-        MySettings.Default.numErinnerungsverspätung = 0
-        MySettings.Default.cbSounds_abspielen = False
+        Fällige_Erinnerung_ohne_Ton()
         Ausführen(Sub()
                       Dim f As Form1 = Verbundenes_Hauptfenster()
                       f.Timer.Enabled = False
@@ -201,10 +202,7 @@ Public Class HauptfensterTests
 
     <Fact>
     Public Sub Beenden_wartet_auf_offene_Fenster_endet_auch_bei_offener_Erinnerung_und_behält_den_Erinnerungsschalter()
-        Dim Datei As String = Neue_Datenbank()
-        Wort(Datei, "house", "Haus", 0)
-        MySettings.Default.numErinnerungsverspätung = 0
-        MySettings.Default.cbSounds_abspielen = False
+        Fällige_Erinnerung_ohne_Ton()
         Dim Beendet As Form1 = Nothing
         Ausführen(Sub()
                       Dim f As Form1 = Verbundenes_Hauptfenster()
