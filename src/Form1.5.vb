@@ -39,10 +39,13 @@ Partial Public Class Form1
                     Klammer_auf = Vorgabe(counter).IndexOf("(")
                     ' This is a length, not an index. Example: for "go (irr.)", "(" is at 3 and
                     ' ")" at 8, giving length 6, which removes "(irr.)" and leaves "go ". Each
-                    ' pass of the loop removes one pair.
-                    Klammer_zu = (Vorgabe(counter).IndexOf(")") - Klammer_auf) + 1
+                    ' pass of the loop removes one pair. ")" is searched from "(" on; with none
+                    ' after it, as in "a) b (c", the loop ends.
+                    Klammer_zu = (Vorgabe(counter).IndexOf(")", Klammer_auf) - Klammer_auf) + 1
                     If Klammer_auf >= 0 And Klammer_zu >= 0 Then
                         Vorgabe(counter) = Vorgabe(counter).Remove(Klammer_auf, Klammer_zu)
+                    Else
+                        Exit Do
                     End If
                 Loop
             End If

@@ -9,13 +9,15 @@ Public Class AntwortTests
     Public Sub Eingabe_prüfen_nimmt_jede_Bedeutung_ohne_Klammern_und_Leerzeichen()
         Ausführen(Sub()
                       Dim f As Form1 = MyProject.Forms.Form1
-                      Dim Vorgabe() As String = {"to go (irr.)", "run / race", "house", "", "", "", "", "", "", ""}
-                      Dim Eingabe() As String = {" to go ", "race", "home", "", "", "", "", "", "", ""}
+                      Dim Vorgabe() As String = {"to go (irr.)", "run / race", "house", "", "1) bank (money)", "", "", "", "", ""}
+                      Dim Eingabe() As String = {" to go ", "race", "home", "", "1) bank", "", "", "", "", ""}
                       f.Eingabe_prüfen(Vorgabe, Eingabe)
                       Assert.Equal(Color.Lime, f.txtEng1.BackColor)
                       Assert.Equal(Color.Lime, f.txtEng2.BackColor)
                       Assert.Equal(Color.Red, f.txtEng3.BackColor)
                       Assert.Equal(Color.White, f.txtEng4.BackColor)
+                      ' Eine schließende Klammer vor der Anmerkung bleibt Teil der Bedeutung.
+                      Assert.Equal(Color.Lime, f.txtEng5.BackColor)
                       ' Aufgedeckt wird die ganze Vorgabe; das Feld ist dann gesperrt.
                       Assert.Equal("run / race", f.txtEng2.Text)
                       Assert.True(f.txtEng2.ReadOnly)
