@@ -73,12 +73,13 @@ Partial Public Class Form1
                         VokabellisteBearbeitenToolStripMenuItem_Click(Nothing, Nothing)
                     Case .Einstellungen_öffnen
                         EinstellungenToolStripMenuItem_Click(Nothing, Nothing)
+                    ' A combination acts like its button or checkbox, so only while that is enabled.
                     Case .Vokabeln_einlesen
-                        btnVokabeln_einlesen_Click(Nothing, Nothing)
+                        If btnVokabeln_einlesen.Enabled Then btnVokabeln_einlesen_Click(Nothing, Nothing)
                     Case .Eingabe_prüfen
-                        btnEingabe_prüfen_Click(Nothing, Nothing)
+                        If btnEingabe_prüfen.Enabled Then btnEingabe_prüfen_Click(Nothing, Nothing)
                     Case .Abfrage_abbrechen
-                        btnAbfrage_abbrechen_Click(Nothing, Nothing)
+                        If btnAbfrage_abbrechen.Enabled Then btnAbfrage_abbrechen_Click(Nothing, Nothing)
                     Case .erste_Zeile
                         ' The abort button being enabled means a quiz is running. Without a quiz,
                         ' this hotkey does nothing.
@@ -90,7 +91,7 @@ Partial Public Class Form1
                             End If
                         End If
                     Case .Deutsch_Englisch
-                        cbDeutsch.Checked = Not cbDeutsch.Checked
+                        If cbDeutsch.Enabled Then cbDeutsch.Checked = Not cbDeutsch.Checked
                     Case .Programm_beenden
                         tsmiBeenden_Click(Nothing, Nothing)
                 End Select

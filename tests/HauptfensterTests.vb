@@ -47,24 +47,43 @@ Public Class HauptfensterTests
         Assert.Equal("Strg + Shift + O", MySettings.Default.Vokabelliste_öffnen)
     End Sub
 
+    ''' <summary>Strg + Shift + Buchstabe, wie ein echter Tastendruck: gehaltene Umschalttasten stehen in den Tastendaten.</summary>
+    Private Shared Sub Strg_Shift(ByVal f As Form1, ByVal Buchstabe As Keys)
+        For Each k As Keys In New Keys() {Keys.ControlKey Or Keys.Control, Keys.ShiftKey Or Keys.Shift Or Keys.Control, Buchstabe Or Keys.Shift Or Keys.Control}
+            Taste(f, "Form1_KeyDown", f, k)
+        Next
+        Taste(f, "Form1_KeyUp", f, Buchstabe Or Keys.Shift Or Keys.Control)
+    End Sub
+
     <Fact>
     Public Sub Gespeicherte_Tastenkombination_und_F1_wirken_im_Hauptfenster()
+        Dim Datei As String = Neue_Datenbank()
+        Wort(Datei, "house", "Haus", 0)
         Ausführen(Sub()
-                      Dim f As Form1 = MyProject.Forms.Form1
-                      ' Wie ein echter Tastendruck: gehaltene Umschalttasten stehen in den Tastendaten.
-                      For Each k As Keys In New Keys() {Keys.ControlKey Or Keys.Control, Keys.ShiftKey Or Keys.Shift Or Keys.Control, Keys.C Or Keys.Shift Or Keys.Control}
-                          Taste(f, "Form1_KeyDown", f, k)
-                      Next
-                      Taste(f, "Form1_KeyUp", f, Keys.C Or Keys.Shift Or Keys.Control)
+                      Dim f As Form1 = Verbundenes_Hauptfenster()
+                      Strg_Shift(f, Keys.C)
                       Assert.True(f.cbDeutsch.Checked)
                       ' Ohne Buchstaben ist es keine Kombination.
                       Taste(f, "Form1_KeyDown", f, Keys.ControlKey Or Keys.Control)
                       Taste(f, "Form1_KeyUp", f, Keys.ControlKey)
                       Assert.True(f.cbDeutsch.Checked)
+                      ' Eine Kombination wirkt nur, solange ihre Schaltfläche frei ist: während der Abfrage
+                      ' wechselt die Richtung nicht und das ungeprüfte Paket bleibt; geprüft wird einmal.
+                      Strg_Shift(f, Keys.V)
+                      Assert.Equal("house", f.txtEng1.Text)
+                      Strg_Shift(f, Keys.C)
+                      Strg_Shift(f, Keys.V)
+                      Assert.True(f.cbDeutsch.Checked)
+                      f.txtDeu1.Text = "Haus"
+                      Strg_Shift(f, Keys.P)
+                      Strg_Shift(f, Keys.P)
+                      Strg_Shift(f, Keys.A)
+                      Assert.Equal("Haus", f.txtDeu1.Text)
                       Taste(f, "Form1_KeyDown", f, Keys.F1)
                   End Sub)
         ' F1 übergibt die Hilfe an xdg-open; ein Fehler käme als Meldung.
-        Assert.Empty(Meldungen)
+        Assert.Equal(New String() {"Alle Vokabeln abgefragt."}, Meldungen)
+        Assert.Equal("1", Sql(Datei, "SELECT Fach_De FROM Vokabeln")(0)(0))
     End Sub
 
     <Fact>
