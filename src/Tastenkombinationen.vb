@@ -251,10 +251,11 @@ Public Class Tastenkombinationen
     End Sub
 
     ''' <summary>
-    ''' Releasing any key ends the capture, even a modifier released before a letter.
+    ''' Releasing any key ends the capture, even a modifier released before a letter. A release
+    ''' without a key pressed in the box, such as that of Enter on a scan button, is not part of it.
     ''' </summary>
     Public Sub Textbox_KeyUp(ByRef Textbox As TextBox)
-        If Textbox.BackColor = SystemColors.Window Then
+        If Textbox.BackColor = SystemColors.Window And Value_saved Then
             ' With no accepted letter, the previous combination comes back. Pressing and releasing
             ' Strg alone changes nothing.
             If Textbox.Text = "" Or Letter = False Then

@@ -33,6 +33,9 @@ Public Class HauptfensterTests
                               ' Strg + Shift + E gehört schon zu den Einstellungen: die alte Kombination bleibt.
                               Klicken(t, "Scan0_Click")
                               Assert.False(t.btnOK.Enabled)
+                              ' Mit Enter auf der Schaltfläche begonnen: das Loslassen von Enter im Feld beendet die Aufnahme nicht.
+                              Taste(t, "txtComb0_KeyUp", t.txtComb0, Keys.Enter)
+                              Assert.False(t.btnOK.Enabled)
                               For Each k As Keys In New Keys() {Keys.ControlKey, Keys.ShiftKey, Keys.E}
                                   Taste(t, "Tastenkombinationen_KeyDown", t, k)
                                   Taste(t, "txtComb0_KeyDown", t.txtComb0, k)
