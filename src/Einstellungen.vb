@@ -2,6 +2,14 @@ Imports Microsoft.Win32
 Public Class Einstellungen
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
+        ' An interval that is no number from 0 to 65535 keeps the dialog open, before anything is
+        ' applied or saved.
+        For Each Abstand As TextBox In New TextBox() {txt01, txt12, txt23, txt34, txt45, txt56}
+            If Not UShort.TryParse(Abstand.Text, Nothing) Then
+                MessageBox.Show("Bitte geben Sie als Lernabstand eine ganze Zahl von 0 bis 65535 ein.", "Englisch Vokabel Lernprogramm", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
+        Next
         If My.Settings.Datenbankpfad <> txtDatenbankdatei.Text Then
             ' If the check fails, the dialog stays open and no setting is saved.
             If Datenbankdatei_prüfen(txtDatenbankdatei.Text) Then
@@ -28,8 +36,7 @@ Public Class Einstellungen
             End If
         End If
 
-        ' Non-numeric text or a value outside 0..65535 throws here. By then a changed database
-        ' path has already been applied.
+        ' The intervals were checked at the start.
         My.Settings.Abstand01 = CType(txt01.Text, UShort)
         My.Settings.Abstand12 = CType(txt12.Text, UShort)
         My.Settings.Abstand23 = CType(txt23.Text, UShort)

@@ -59,11 +59,18 @@ Public Class EinstellungenTests
                                                        File.WriteAllText(e.txtDatenbankdatei.Text, "")
                                                        Klicken(e, "OK_Button_Click")
                                                        Assert.True(e.Visible)
+                                                       ' Ein Lernabstand ohne Zahl hält den Dialog offen; die neue Datei gilt dann noch nicht.
+                                                       e.txt12.Text = "zwei"
                                                        e.txtDatenbankdatei.Text = Andere
+                                                       Klicken(e, "OK_Button_Click")
+                                                       Assert.True(e.Visible)
+                                                       Assert.Contains(Erste, f.locConnection.ConnectionString)
+                                                       e.txt12.Text = "2"
                                                        Klicken(e, "OK_Button_Click")
                                                    End Sub)
                       Klicken(f, "EinstellungenToolStripMenuItem_Click")
-                      Assert.Equal(New String() {"Die angegebene Datei existiert nicht!", "Die angegebene Datei ist kein *.mdf Datei!"}, Meldungen)
+                      Assert.Equal(New String() {"Die angegebene Datei existiert nicht!", "Die angegebene Datei ist kein *.mdf Datei!",
+                                                 "Bitte geben Sie als Lernabstand eine ganze Zahl von 0 bis 65535 ein."}, Meldungen)
                       Assert.Equal(ConnectionState.Open, f.locConnection.State)
                       Assert.Contains(Andere, f.locConnection.ConnectionString)
                   End Sub)
