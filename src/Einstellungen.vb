@@ -214,8 +214,14 @@ Public Class Einstellungen
     End Sub
 
     Public Function cbAutostart_CheckedChanged() As Boolean
-        ' OpenSubKey returns Nothing if the Run key is missing. That case is reported as failure.
-        Dim regKey As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
+        ' OpenSubKey returns Nothing if the Run key is missing, and throws for a user who may not
+        ' write the machine-wide key. Both cases are reported as failure.
+        Dim regKey As RegistryKey
+        Try
+            regKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
+        Catch ex As Exception
+            Return False
+        End Try
 
 
         If regKey Is Nothing Then
@@ -225,8 +231,8 @@ Public Class Einstellungen
         If cbAutostart.Checked Then
             regKey.SetValue("EVL", My.Application.Info.DirectoryPath & "\Englisch Vokabel Lernprogramm.exe")
         Else
-            ' DeleteValue throws if "EVL" does not exist. The name must match the one set above.
-            regKey.DeleteValue("EVL")
+            ' A missing "EVL" is not an error. The name must match the one set above.
+            regKey.DeleteValue("EVL", False)
         End If
 
         regKey.Close()
