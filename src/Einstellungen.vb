@@ -18,9 +18,8 @@ Public Class Einstellungen
                 Form1.SQL_Verbindung_beenden()
                 Try
                     Form1.tsmiVerbindung.Enabled = False
-                    ' ConnectTimeout is still the value stored before this dialog, because
-                    ' numTimeout is written further below.
-                    Form1.locConnection = New SqlClient.SqlConnection("Data Source=.\SQLEXPRESS;Connect Timeout=" & My.Settings.ConnectTimeout & ";AttachDbFilename=" & My.Settings.Datenbankpfad & ";Integrated Security=True;User Instance=True")
+                    ' The timeout set in this dialog applies; it is stored further below.
+                    Form1.locConnection = New SqlClient.SqlConnection("Data Source=.\SQLEXPRESS;Connect Timeout=" & numTimeout.Value & ";AttachDbFilename=" & My.Settings.Datenbankpfad & ";Integrated Security=True;User Instance=True")
                     Form1.locConnection.Open()
                     Form1.Verbindung_hergestellt()
                     Form1.nächstes_Abfragedatum_bestimmen()
@@ -146,6 +145,8 @@ Public Class Einstellungen
         Try
 
             Form1.tsmiVerbindung.Enabled = False
+            ' An open connection is closed before it is replaced.
+            Form1.SQL_Verbindung_beenden()
             ' The test uses the unsaved values in the dialog, not My.Settings.
             Form1.locConnection = New SqlClient.SqlConnection("Data Source=.\SQLEXPRESS;Connect Timeout=" & numTimeout.Value & ";AttachDbFilename=" & txtDatenbankdatei.Text & ";Integrated Security=True;User Instance=True")
             Form1.locConnection.Open()
