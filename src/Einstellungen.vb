@@ -199,7 +199,7 @@ Public Class Einstellungen
         ElseIf IO.File.Exists(Datei) = False Then
             MessageBox.Show("Die angegebene Datei existiert nicht!", "Englisch Vokabel Lernprogramm", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return False
-        ElseIf IO.Path.GetExtension(Datei) <> ".mdf" Then
+        ElseIf IO.Path.GetExtension(Datei).ToLower <> ".mdf" Then
             MessageBox.Show("Die angegebene Datei ist kein *.mdf Datei!", "Englisch Vokabel Lernprogramm", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return False
         Else
