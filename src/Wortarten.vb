@@ -15,8 +15,8 @@ Public Class Wortarten
                 Fehler = True
                 Exit Sub
             End If
-            ' Answering No leaves the dialog open and the changes unsaved.
-            If (MessageBox.Show("Einträge in dieser Liste können nicht mehr nachträglich gelöscht werden!" & vbLf & "Wollen Sie trotzdem fortfahren und die aktuellen Änderungen speichern?", "Englisch Vokabel Lernprogramm", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> Windows.Forms.DialogResult.Yes) Then Exit Sub
+            ' Answering No leaves the dialog open and the changes unsaved, also when closing.
+            If (MessageBox.Show("Einträge in dieser Liste können nicht mehr nachträglich gelöscht werden!" & vbLf & "Wollen Sie trotzdem fortfahren und die aktuellen Änderungen speichern?", "Englisch Vokabel Lernprogramm", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> Windows.Forms.DialogResult.Yes) Then Fehler = True : Exit Sub
             ' The pending grid edit must reach the data set before Update writes it to the
             ' database.
             Me.Validate()
@@ -44,7 +44,7 @@ Public Class Wortarten
             Select Case MessageBox.Show("Änderungen speichern?", "Englisch Vokabel Lernprogramm", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
                 Case System.Windows.Forms.DialogResult.Yes
                     OK_Button_Click(Nothing, Nothing)
-                    ' Fehler is True when invalid cells block the save, so the form stays open.
+                    ' Fehler is True when invalid cells or a No block the save, so the form stays open.
                     If Fehler = True Then e.Cancel = True
                 Case System.Windows.Forms.DialogResult.No
                 Case System.Windows.Forms.DialogResult.Cancel
