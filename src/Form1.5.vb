@@ -362,7 +362,9 @@ Partial Public Class Form1
             End If
 
             '----------befüllen der Wiederholungsliste
-            While IDCounter < Vokabel_ID.Length
+            ' Ends when the list is full or after repetition count 254, the last one the Byte
+            ' counter can pass; with fewer suitable words the list stays short.
+            While IDCounter < Vokabel_ID.Length And counter < 255
                 ' counter now holds the repetition count, starting at 0. Words asked least often
                 ' therefore fill the list first.
                 locCommand.Parameters("@Wdh").Value = counter

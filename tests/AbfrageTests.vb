@@ -48,6 +48,8 @@ Public Class AbfrageTests
         Dim Datei As String = Neue_Datenbank()
         Wort(Datei, "to go (irr.)", "gehen / laufen", 0)
         Wort(Datei, "house", "Haus", 0)
+        ' Eine Wiederholungszahl, die keine Zahl ist (von Hand in der Vokabelliste), trifft keine Runde.
+        Sql(Datei, "UPDATE Vokabeln SET Wdh_De = 'x' WHERE Vokabel_ID = " & Wort(Datei, "tree", "Baum", 7, Tage_her:=1))
         Ausführen(Sub()
                       Dim f As Form1 = Verbundenes_Hauptfenster()
                       f.cbDeutsch.Checked = True
@@ -61,6 +63,7 @@ Public Class AbfrageTests
                       Assert.Equal(Color.Lime, f.txtDeu1.BackColor)
                       Assert.Equal(Color.Lime, f.txtDeu2.BackColor)
                   End Sub)
+        Assert.Equal(New String() {"Alle Vokabeln abgefragt."}, Meldungen)
         Assert.Equal(2L, Sql(Datei, "SELECT count(*) FROM Vokabeln WHERE Fach_De = '1' AND Fach_En = '0' AND Datum_letzte_Abfrage_En IS NULL")(0)(0))
     End Sub
 
