@@ -2,7 +2,7 @@ Public Class Abfrage_bereit
 
     Dim Button_clicked As Boolean
 
-    Private Sub Dialog1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Abfrage_bereit_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Closing by the title bar or Alt+F4 counts as "Jetzt nicht !", so the result still
         ' follows the checkbox.
         If Button_clicked = False Then

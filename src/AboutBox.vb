@@ -1,6 +1,6 @@
 Public NotInheritable Class AboutBox
 
-    Private Sub AboutBox1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub AboutBox_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Formular initialisieren
 
         ' Titel von "Info über <Formulartitel>" (in Entwicklungsumgebung festgelegt) festlegen.
