@@ -3,6 +3,8 @@ Imports System.Data.SqlClient
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
+#Region " Windows Form Designer generated code "
+
     Public Sub New()
         InitializeComponent()
     End Sub
@@ -108,6 +110,8 @@ Partial Public Class Form1
     Friend WithEvents tsmiErinnerung As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tsmiWortarten As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tsmiVerbindung As System.Windows.Forms.ToolStripMenuItem
+
+#End Region
 
     'Klassen Deklaration
     Friend locConnection As SqlConnection
