@@ -68,7 +68,7 @@ Public Class Einstellungen
         ' Load copied into the checkbox. On failure cbStartmodus keeps its old value, so the next
         ' OK tries again.
         If cbAutostart.Checked <> My.Settings.cbStartmodus Then
-            If cbAutostart_CheckedChanged() = False Then
+            If Autostart_übernehmen() = False Then
                 MessageBox.Show("Der Autostarteintrag konnte nicht erstellt werden.", "Englisch Vokabel Lernprogramm", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         End If
@@ -214,7 +214,7 @@ Public Class Einstellungen
         If Datenbankdatei_prüfen(ofdDatenbank.FileName) = False Then e.Cancel = True
     End Sub
 
-    Public Function cbAutostart_CheckedChanged() As Boolean
+    Public Function Autostart_übernehmen() As Boolean
         ' OpenSubKey returns Nothing if the Run key is missing, and throws for a user who may not
         ' write the machine-wide key. Both cases are reported as failure.
         Dim regKey As RegistryKey

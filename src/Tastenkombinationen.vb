@@ -45,7 +45,7 @@ Public Class Tastenkombinationen
         txtComb7.BackColor = SystemColors.Control
     End Sub
 
-    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+    Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         ' The pairing of text boxes to settings must match the Load handler, or actions swap
         ' shortcuts.
         My.Settings.Vokabelliste_öffnen = txtComb0.Text
@@ -61,7 +61,7 @@ Public Class Tastenkombinationen
         Close()
     End Sub
 
-    Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAbbrechen.Click
+    Private Sub btnAbbrechen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAbbrechen.Click
         DialogResult = System.Windows.Forms.DialogResult.Cancel
         Close()
     End Sub

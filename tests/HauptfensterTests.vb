@@ -42,7 +42,7 @@ Public Class HauptfensterTests
                               Next
                               Taste(t, "txtComb0_KeyUp", t.txtComb0, Keys.E)
                               Assert.Equal("Strg + Shift + O", t.txtComb0.Text)
-                              Klicken(t, "OK_Button_Click")
+                              Klicken(t, "btnOK_Click")
                           End Sub)
                       Klicken(f, "TastenkombinationenToolStripMenuItem_Click")
                   End Sub)
