@@ -15,36 +15,36 @@ Partial Public Class Form1
                     ' Each modifier is added once, in the order pressed. "Strg + Shift + A" and
                     ' "Shift + Strg + A" are different strings, and only an exact match with the
                     ' stored setting triggers an action.
-                    If Control = 0 Then
+                    If Not Control Then
                         Kombination &= "Strg + "
                         Control = True
                     End If
                 Case Keys.Menu
-                    If Alt = 0 Then
+                    If Not Alt Then
                         Kombination &= "Alt + "
                         Alt = True
                     End If
                 Case Keys.ShiftKey
-                    If Shift = 0 Then
+                    If Not Shift Then
                         Kombination &= "Shift + "
                         Shift = True
                     End If
                 Case Keys.LWin
-                    If LWin = 0 Then
+                    If Not LWin Then
                         Kombination &= "LWin + "
                         LWin = True
                     End If
                 Case Keys.RWin
-                    If RWin = 0 Then
+                    If Not RWin Then
                         Kombination &= "RWin + "
                         RWin = True
                     End If
             End Select
         End If
 
-        ' Only A–Z (key codes 65–90) can end a combination, and only when at least one modifier is
+        ' Only a letter A–Z can end a combination, and only when at least one modifier is
         ' already held.
-        If e.KeyCode >= 65 And e.KeyCode <= 90 And Letter = 0 And (Control = True Or Alt = True Or Shift = True Or LWin = True Or RWin = True) Then
+        If e.KeyCode >= Keys.A And e.KeyCode <= Keys.Z And Letter = False And (Control = True Or Alt = True Or Shift = True Or LWin = True Or RWin = True) Then
             Kombination &= e.KeyCode.ToString
             Letter = True
         End If
@@ -52,12 +52,12 @@ Partial Public Class Form1
         ' Clears any partial combination so it cannot merge with keys pressed after help opens.
         If e.KeyCode = Keys.F1 Then
             HilfeToolStripMenuItem1_Click(Nothing, Nothing)
-            Control = 0
-            Alt = 0
-            Shift = 0
-            LWin = 0
-            RWin = 0
-            Letter = 0
+            Control = False
+            Alt = False
+            Shift = False
+            LWin = False
+            RWin = False
+            Letter = False
             Kombination = ""
         End If
     End Sub
@@ -96,12 +96,12 @@ Partial Public Class Form1
                         tsmiBeenden_Click(Nothing, Nothing)
                 End Select
             End With
-            Control = 0
-            Alt = 0
-            Shift = 0
-            LWin = 0
-            RWin = 0
-            Letter = 0
+            Control = False
+            Alt = False
+            Shift = False
+            LWin = False
+            RWin = False
+            Letter = False
             Kombination = ""
         End If
     End Sub
@@ -420,9 +420,8 @@ Partial Public Class Form1
                     ' A failed sound is suppressed only until the reminder dialog closes. After
                     ' that, playback is tried again.
                     Soundfehler = False
-                    ' These are DialogResult values: 1 is OK, 2 is Cancel, 3 is Abort.
                     Select Case Dialog_Result
-                        Case 1
+                        Case Windows.Forms.DialogResult.OK
                             Restore()
                             If Deutsch_Abfrage = True Then
                                 cbDeutsch.Checked = True
@@ -433,14 +432,14 @@ Partial Public Class Form1
                             NotifyIcon.Visible = False
                             NotifyIcon.Visible = True
                             Call btnVokabeln_einlesen_Click(Nothing, Nothing)
-                        Case 2
+                        Case Windows.Forms.DialogResult.Cancel
                             ' Snooze: the reminder fires again after about 300 more ticks while
                             ' the reminder condition holds.
                             GongTimer = 300
                             NotifyIcon.Visible = False
                             NotifyIcon.Visible = True
-                        Case 3
-                            ' 10001 is decremented once to 10000 and then holds. Like case 1, this
+                        Case Windows.Forms.DialogResult.Abort
+                            ' 10001 is decremented once to 10000 and then holds. Like OK, this
                             ' stops reminders until GongTimer is reset to 0.
                             GongTimer = 10001
                             NotifyIcon.Visible = False

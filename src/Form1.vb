@@ -190,7 +190,7 @@ Partial Public Class Form1
     Friend SQL_Verbindung As Int16 = 0
     Friend Verzögern As Boolean = True
     Private Deutsch_Abfrage As Boolean
-    Private Dialog_Result As Int16
+    Private Dialog_Result As Windows.Forms.DialogResult
     ''' <summary>
     ''' Set by Shutdown when it declined the open Abfrage_bereit; Timer_Tick ends the program after it.
     ''' </summary>

@@ -330,10 +330,9 @@ Public Class Tastenkombinationen
                 End Select
             End If
 
-            ' Key codes 65 to 90 are Keys.A to Keys.Z, whose names are single letters. At least
-            ' one modifier is required. For example, Strg then Shift then S gives "Strg + Shift +
-            ' S".
-            If e.KeyCode >= 65 And e.KeyCode <= 90 And Letter = False And (Control = True Or Alt = True Or Shift = True Or LWin = True Or RWin = True) Then
+            ' Keys.A to Keys.Z have single letters as names. At least one modifier is required.
+            ' For example, Strg then Shift then S gives "Strg + Shift + S".
+            If e.KeyCode >= Keys.A And e.KeyCode <= Keys.Z And Letter = False And (Control = True Or Alt = True Or Shift = True Or LWin = True Or RWin = True) Then
                 ' Duplicates are found by comparing text. "Shift + Strg + S" differs from "Strg +
                 ' Shift + S", because modifiers appear in the order they were pressed. The scanned
                 ' box holds only the modifier prefix here, so it may take back its own
