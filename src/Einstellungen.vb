@@ -111,23 +111,23 @@ Public Class Einstellungen
 
 
         ' A stored index outside 0..3 throws when assigned to SelectedIndex.
-        cmb01.SelectedIndex = CType(My.Settings.cmb01, Integer)
-        cmb12.SelectedIndex = CType(My.Settings.cmb12, Integer)
-        cmb23.SelectedIndex = CType(My.Settings.cmb23, Integer)
-        cmb34.SelectedIndex = CType(My.Settings.cmb34, Integer)
-        cmb45.SelectedIndex = CType(My.Settings.cmb45, Integer)
-        cmb56.SelectedIndex = CType(My.Settings.cmb56, Integer)
+        cmb01.SelectedIndex = My.Settings.cmb01
+        cmb12.SelectedIndex = My.Settings.cmb12
+        cmb23.SelectedIndex = My.Settings.cmb23
+        cmb34.SelectedIndex = My.Settings.cmb34
+        cmb45.SelectedIndex = My.Settings.cmb45
+        cmb56.SelectedIndex = My.Settings.cmb56
 
-        cmbFalsche_Vokabel.SelectedIndex = CType(My.Settings.cmbFalsche_Vokabel, Integer)
-        cmbNicht_gewusst.SelectedIndex = CType(My.Settings.cmbNicht_gewusst, Integer)
+        cmbFalsche_Vokabel.SelectedIndex = My.Settings.cmbFalsche_Vokabel
+        cmbNicht_gewusst.SelectedIndex = My.Settings.cmbNicht_gewusst
 
         ' Stored values must lie within each control's Minimum..Maximum, or the assignment throws.
         ' For example, Paketgröße must be 10..250 and Anwahlversuche 1..3.
-        numPaketgröße.Value = CType(My.Settings.numPaketgröße, Decimal)
-        numErinnerungsverspätung.Value = CType(My.Settings.numErinnerungsverspätung, Decimal)
+        numPaketgröße.Value = My.Settings.numPaketgröße
+        numErinnerungsverspätung.Value = My.Settings.numErinnerungsverspätung
         cbAutostart.Checked = My.Settings.cbStartmodus
-        numTimeout.Value = CType(My.Settings.ConnectTimeout, Decimal)
-        numStartverzögerung.Value = CType(My.Settings.Startverzögerung, Decimal)
+        numTimeout.Value = My.Settings.ConnectTimeout
+        numStartverzögerung.Value = My.Settings.Startverzögerung
         ' Order matters: rbProgrammverzeichnis is set after this line, and its CheckedChanged
         ' replaces this text with the program-directory path.
         txtDatenbankdatei.Text = My.Settings.Datenbankpfad
@@ -138,7 +138,7 @@ Public Class Einstellungen
             rbAndere.Checked = True
         End If
         cbDynPaketgröße.Checked = My.Settings.cbDynPaketgröße
-        numAnwahlversuche.Value = CType(My.Settings.numVerbindungsversuche, Decimal)
+        numAnwahlversuche.Value = My.Settings.numVerbindungsversuche
     End Sub
 
     Private Sub btnVerbindung_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVerbindung.Click

@@ -334,7 +334,7 @@ Partial Public Class Form1
 #End Region
 #End Region
 
-#Region "Datanase-Connection"
+#Region "Database-Connection"
 
     ''' <summary>
     ''' Must stay the exact inverse of Verbindung_getrennt; each of the four controls is set in

@@ -7,7 +7,7 @@ Partial Public Class Form1
 
 #Region " Prozeduren "
 
-#Region " Datenbank abfragen 2 "
+#Region " Datenbank abfragen "
 #Region " Vokabel IDs einlesen "
     ''' <summary>
     ''' Arrays are sized to the batch size from the settings and refilled on every call. IDs and
@@ -161,7 +161,7 @@ Partial Public Class Form1
         locCommand.CommandText = Abfrage
         locDataReader = locCommand.ExecuteReader
         While locDataReader.Read
-            Fach = CShort(locDataReader.GetValue(0).ToString)
+            Fach = CShort(locDataReader.GetValue(0))
             If Fach = 0 Then
                 Datum_letzte_Abfrage = Date.Now
             ElseIf Fach <= 6 And Not IsDBNull(locDataReader.GetValue(1)) Then

@@ -53,9 +53,9 @@ Partial Public Class Form1
 
         '---------------Eingaben prüfen---------------
 
-        '2D Multithinking-Array dim:
+        '2D-Array der Bedeutungen dim:
         Dim Vorgabe_2D(9, 4) As String
-        Dim Multithinking_Spliter(4) As String
+        Dim Bedeutungen() As String
         For counter1 As Integer = 0 To 9
 
 
@@ -68,13 +68,13 @@ Partial Public Class Form1
         For counter1 = 0 To 9
             ' Only the first five meanings are kept. Example: "gehen / laufen" fills slots 0 and
             ' 1, and slots 2 to 4 stay "" from the clearing loop.
-            Multithinking_Spliter = Vorgabe(counter1).Split("/")
+            Bedeutungen = Vorgabe(counter1).Split("/")
             For counter2 = 0 To 4
                 'Text in 2D-Array aufnehmen:
-                Vorgabe_2D(counter1, counter2) = Multithinking_Spliter(counter2)
+                Vorgabe_2D(counter1, counter2) = Bedeutungen(counter2)
                 ' Stops after the last piece, so the index never runs past the end of the split
                 ' result.
-                If counter2 = (Multithinking_Spliter.Length - 1) Then Exit For
+                If counter2 = (Bedeutungen.Length - 1) Then Exit For
             Next
         Next
 
@@ -323,7 +323,7 @@ Partial Public Class Form1
             ' Reading stops as soon as Vokabel_ID is full; any rows not yet read are discarded
             ' when the reader is closed.
             While locDataReader.Read And IDCounter < Vokabel_ID.Length
-                Vokabel_ID(IDCounter) = CInt(locDataReader.GetValue(0).ToString)
+                Vokabel_ID(IDCounter) = CInt(locDataReader.GetValue(0))
                 IDCounter = IDCounter + 1
             End While
             locDataReader.Close()
@@ -340,7 +340,7 @@ Partial Public Class Form1
             End If
             locDataReader = locCommand.ExecuteReader
             While locDataReader.Read And IDCounter < Vokabel_ID.Length
-                Vokabel_ID(IDCounter) = CInt(locDataReader.GetValue(0).ToString)
+                Vokabel_ID(IDCounter) = CInt(locDataReader.GetValue(0))
                 IDCounter = IDCounter + 1
             End While
             counter += 1
@@ -375,14 +375,14 @@ Partial Public Class Form1
                 ' Abfrage_Zeit(2).
                 While locDataReader.Read And IDCounter < Vokabel_ID.Length
                     '---------------------------Fach muss <> 0 sein
-                    If CDbl(locDataReader.GetValue(1).ToString) <> 0 Then
+                    If CInt(locDataReader.GetValue(1)) <> 0 Then
                         '---------------------------Fachabfrage: darf natürlich nicht schon im 7. Fach stehen-------------------
-                        If CDbl(locDataReader.GetValue(1).ToString) <> 7 Then
+                        If CInt(locDataReader.GetValue(1)) <> 7 Then
                             '---------------------------Prüfen ob Aktionsdatum nach Abfragezeitpunkt+Fachzeit---------------------------
                             '---------------------------nach 6 Fächern ist jede Wiederholung fällig-------------------------------------
-                            If CDate(locDataReader.GetValue(2).ToString) > Abfrage_Zeit(CInt(CDbl(locDataReader.GetValue(1).ToString) - 1)) Then
+                            If CDate(locDataReader.GetValue(2)) > Abfrage_Zeit(CInt(locDataReader.GetValue(1)) - 1) Then
                                 'Wiederholungsvokabelabfrage:
-                                Vokabel_ID(IDCounter) = CInt(locDataReader.GetValue(0).ToString)
+                                Vokabel_ID(IDCounter) = CInt(locDataReader.GetValue(0))
                                 Wiederholung_ID(IDCounter) = True
 
                                 If Dyn_Paketgröße = True Then
@@ -397,7 +397,7 @@ Partial Public Class Form1
                             End If
                         Else
                             '------------------------------wenn im Fach 7 alle Vokabeln als Wiederholung aufgenommen-------------------
-                            Vokabel_ID(IDCounter) = CInt(locDataReader.GetValue(0).ToString)
+                            Vokabel_ID(IDCounter) = CInt(locDataReader.GetValue(0))
                             Wiederholung_ID(IDCounter) = True
 
                             If Dyn_Paketgröße = True Then

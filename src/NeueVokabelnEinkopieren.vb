@@ -111,8 +111,7 @@ Public Class NeueVokabelnEinkopieren
         End If
 
         'Zeilen anhand von Einzelvokabeln aufteilen
-        ReDim Vokabeln(Zwischenablage.Split(vbLf).Length - 1)
-        Array.Copy(Zwischenablage.Split(vbLf), Vokabeln, Zwischenablage.Split(vbLf).Length)
+        Vokabeln = Zwischenablage.Split(vbLf)
 
         'In den einzelnen Vokabeln alle Zeichenumbrüche löschen
         For i As UInt16 = 0 To Vokabeln.Length - 1
@@ -143,9 +142,8 @@ Public Class NeueVokabelnEinkopieren
                 ReDim Preserve Wortarten_ID(counter)
                 ReDim Preserve Wortarten_Value(counter)
 
-                Wortarten_ID(counter) = CInt(Form1.locDataReader.GetValue(0).ToString())
-                Wortarten_Value(counter) = Form1.locDataReader.GetValue(1).ToString
-                Wortarten_Value(counter) = Wortarten_Value(counter).Trim
+                Wortarten_ID(counter) = CInt(Form1.locDataReader.GetValue(0))
+                Wortarten_Value(counter) = Form1.locDataReader.GetValue(1).ToString.Trim
                 counter = counter + 1
             End While
             Form1.locDataReader.Close()
