@@ -179,7 +179,6 @@ Public Class Einstellungen
 
             txtDatenbankdatei.Text = My.Application.Info.DirectoryPath & "\Vokabelliste.mdf"
             txtDatenbankdatei.ReadOnly = True
-            btnDatenbank.Enabled = False
         End If
     End Sub
 
@@ -187,7 +186,6 @@ Public Class Einstellungen
         If rbAndere.Checked = True Then
             btnDatenbank.Enabled = True
             txtDatenbankdatei.ReadOnly = False
-            btnDatenbank.Enabled = True
         End If
     End Sub
 
